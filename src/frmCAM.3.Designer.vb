@@ -1,0 +1,55 @@
+Partial Class frmCAM
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents IncollaToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ctxtCAM_WAYCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ResolutionModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenu025g As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenu8192 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents grpCAMView As System.Windows.Forms.GroupBox
+    Friend WithEvents panelCol As System.Windows.Forms.Panel
+    Friend WithEvents panelRow As System.Windows.Forms.Panel
+    Friend WithEvents panelCAM As System.Windows.Forms.Panel
+    Friend WithEvents grpCAMResolution As System.Windows.Forms.GroupBox
+    Friend WithEvents radResolution2 As System.Windows.Forms.RadioButton
+    Friend WithEvents radResolution1 As System.Windows.Forms.RadioButton
+    Friend WithEvents grpCELLClickMode As System.Windows.Forms.GroupBox
+    Friend WithEvents radCELLToggle As System.Windows.Forms.RadioButton
+    Friend WithEvents radCELLClear As System.Windows.Forms.RadioButton
+    Friend WithEvents radCELLSet As System.Windows.Forms.RadioButton
+    Friend WithEvents radCELLNone As System.Windows.Forms.RadioButton
+    Friend WithEvents ctxtCAM_WAYRename As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ctxtCAM_WAYShift As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents grpFunctionIncremental As System.Windows.Forms.GroupBox
+    Friend WithEvents btnENC_CUSTOM As System.Windows.Forms.Button
+    Friend WithEvents btnENC_HALL As System.Windows.Forms.Button
+    Friend WithEvents btnENC_ABS As System.Windows.Forms.Button
+    Friend WithEvents btnENC_INC As System.Windows.Forms.Button
+    Friend WithEvents grpWAYEdit As System.Windows.Forms.GroupBox
+    Friend WithEvents btnWAYShift As System.Windows.Forms.Button
+    Friend WithEvents btnWAYToggle As System.Windows.Forms.Button
+    Friend WithEvents btnWAYSet As System.Windows.Forms.Button
+    Friend WithEvents btnWAYClear As System.Windows.Forms.Button
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents pbZoomDimensione As System.Windows.Forms.PictureBox
+    Friend WithEvents pbZoomEti As System.Windows.Forms.PictureBox
+    Friend WithEvents pbCAM_Etichette As System.Windows.Forms.PictureBox
+    Friend WithEvents lblZoom As System.Windows.Forms.Label
+    Friend WithEvents btnZoomMinus As System.Windows.Forms.Button
+    Friend WithEvents btnZoomPlus As System.Windows.Forms.Button
+    Friend WithEvents pbCAM As System.Windows.Forms.PictureBox
+    Friend WithEvents pbZoomToView As System.Windows.Forms.PictureBox
+    Friend WithEvents panelWAYlabel As System.Windows.Forms.Panel
+    Friend WithEvents ckTips As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnPWD_Read As System.Windows.Forms.Button
+    Friend WithEvents btnPWD_Write As System.Windows.Forms.Button
+End Class
