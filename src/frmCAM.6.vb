@@ -77,7 +77,7 @@ Partial Public Class frmCAM
         For i = 0 To Interval - 1
             ' Integer division comes first. With 8192 rows and 16 labels, the labels are 512 rows
             ' apart.
-            CurrentValue = RowsNumber \ Interval * i
+            CurrentValue = (RowsNumber \ Interval) * i
             ' A label before the start row is placed after the wrap point. For example, start 8000
             ' and label 0 give Y 192.
             If CurrentValue - pbStartRowToShow < 0 Then

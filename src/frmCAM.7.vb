@@ -8,12 +8,6 @@ Partial Public Class frmCAM
 
 #Region "Serial Port Constants, Variables and Arrays"
 
-    Public Const CMD_RX_ENC1 = &H85
-    Public Const CMD_RX_ENC2 = &H86
-    Public Const CMD_RX_Connection = &H87
-    Public Const CMD_RX_ACK = &H8A
-    Public Const CMD_RX_EPROMtoUSB = &H8C
-    Public Const CMD_RX_PASSWORD = &H93
 #End Region
 
     Public Shared Sub ENC_ABS(ByVal WayD() As Byte, ByVal Resolution As Integer, ByVal Leading As String, ByVal Code As String, ByVal Rename As Boolean)

@@ -1,0 +1,77 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Test helpers. Each test runs on its own STA thread, so the forms' default instances
+''' (My.Forms, one per thread) start fresh; modal boxes are answered from a timer.
+''' </summary>
+Module UI
+
+    Public Sub RunUI(ByVal body As Action)
+        Dim err As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    err = ex
+                                Finally
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                        If TypeOf f Is HR820_SW.frmCAM Then CType(f, HR820_SW.frmCAM).CambioLinguaInCorso = True
+                                        f.Dispose()
+                                    Next
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If err IsNot Nothing Then Throw New Exception(err.ToString())
+    End Sub
+
+    ''' <summary>The main window as the program opens it: the default instance of frmCAM.</summary>
+    Public Function MainWindow() As HR820_SW.frmCAM
+        HR820_SW.frmCAM.CodiceLingua = 0
+        Dim f = HR820_SW.My.MyProject.Forms.frmCAM
+        f.Show()
+        Pump(200)
+        Return f
+    End Function
+
+    Public Sub Pump(ByVal ms As Integer)
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop While sw.ElapsedMilliseconds < ms
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next modal boxes in turn. A step is a button caption ("Yes", "OK"), or
+    ''' "text>Button" to type text into the box's text field first. Returns what each box said.
+    ''' </summary>
+    Public Function Answer(ByVal ParamArray steps() As String) As List(Of String)
+        Dim said As New List(Of String)
+        Dim todo As New Queue(Of String)(steps)
+        Dim tm As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    If todo.Count = 0 OrElse Not f.Modal OrElse Not f.Visible Then Continue For
+                                    Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                    said.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
+                                    Dim stepText = todo.Dequeue()
+                                    If stepText.Contains(">") Then
+                                        Dim field = f.Controls.Cast(Of Control).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
+                                        field.Text = stepText.Substring(0, stepText.LastIndexOf(">"))
+                                        stepText = stepText.Substring(stepText.LastIndexOf(">") + 1)
+                                    End If
+                                    f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = stepText).PerformClick()
+                                Next
+                                If todo.Count = 0 Then tm.Stop()
+                            End Sub
+        tm.Start()
+        Return said
+    End Function
+
+    Public Function Cells(ByVal f As HR820_SW.frmCAM) As List(Of Button)
+        Return f.panelCAM.Controls.OfType(Of Button).ToList()
+    End Function
+End Module

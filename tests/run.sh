@@ -1,0 +1,7 @@
+#!/bin/bash
+# Builds the program and its tests, then runs the tests under Xvfb with Mono.
+set -e
+cd "$(dirname "$0")/.."
+dotnet build tests/HR820SW.Tests.vbproj
+packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
+xvfb-run -a -s "-screen 0 1920x1080x24" mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Debug/net48/HR820SW.Tests.dll -parallel none "$@"
