@@ -16,6 +16,7 @@ Partial Class frmCAM
     Friend WithEvents toolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents InformazionisuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tmr_Program As System.Windows.Forms.Timer
+    Friend WithEvents tmr_SP1 As System.Windows.Forms.Timer
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents Panel_Base As System.Windows.Forms.Panel
     Friend WithEvents led_Connection As System.Windows.Forms.PictureBox

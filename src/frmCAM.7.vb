@@ -340,6 +340,16 @@ Partial Public Class frmCAM
         End If
     End Sub
 
+    Private Sub tmr_SP1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmr_SP1.Tick
+        ' Mono never raises SP1.DataReceived, so this timer hands the waiting bytes to it. It stops
+        ' while a reply is handled, so a message box shown there does not hand it on again.
+        If SP1.IsOpen AndAlso SP1.BytesToRead > 0 Then
+            tmr_SP1.Enabled = False
+            SP1_DataReceived(SP1, Nothing)
+            tmr_SP1.Enabled = True
+        End If
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Each tick closes the current port and tries the next. After the last port has had its
         ' tick without a reply, the search ends as not connected.

@@ -119,6 +119,7 @@ Partial Class frmCAM
         Me.grpFunctionIncremental = New System.Windows.Forms.GroupBox
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.tmr_Program = New System.Windows.Forms.Timer(Me.components)
+        Me.tmr_SP1 = New System.Windows.Forms.Timer(Me.components)
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog
         Me.grpCELLClickMode.SuspendLayout()
@@ -153,6 +154,11 @@ Partial Class frmCAM
         'Timer1
         '
         Me.Timer1.Interval = 2000
+        '
+        'tmr_SP1
+        '
+        Me.tmr_SP1.Enabled = True
+        Me.tmr_SP1.Interval = 1
         '
         'btnENC_CUSTOM
         '

@@ -44,6 +44,15 @@ Module UI
         Loop While sw.ElapsedMilliseconds < ms
     End Sub
 
+    ''' <summary>Pumps events until the condition holds, or fails after the given time.</summary>
+    Public Sub WaitUntil(ByVal condition As Func(Of Boolean), Optional ByVal ms As Integer = 30000)
+        Dim sw = Diagnostics.Stopwatch.StartNew()
+        Do Until condition()
+            If sw.ElapsedMilliseconds > ms Then Throw New TimeoutException("condition not met in " & ms & " ms")
+            Pump(20)
+        Loop
+    End Sub
+
     ''' <summary>
     ''' Answers the next modal boxes in turn. A step is a button caption ("Yes", "OK"), or
     ''' "text>Button" to type text into the box's text field first. Returns what each box said.
