@@ -90,6 +90,9 @@ Partial Public Class frmCAM
         ' application.
         If Not CambioLinguaInCorso Then
             SP1.Close()
+            ' Application.Exit raises Closing again on the forms still open; the empty title
+            ' keeps this form from asking to save a second time.
+            Text = vbNullString
             ' This ends the whole application, not just this form.
             Application.Exit()
         End If

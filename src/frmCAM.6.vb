@@ -275,6 +275,14 @@ Partial Public Class frmCAM
 
             End If
         End If
+        ' The Tools > Resolution Mode menu shows the mode in force.
+        ToolStripMenu025g.Checked = ModeAngleOn
+        ToolStripMenu8192.Checked = Not ModeAngleOn
+    End Sub
+
+    Private Sub ToolStripMenuResolution_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenu025g.Click, ToolStripMenu8192.Click
+        ' The menu selects the mode through the radio buttons, with the same confirmation.
+        If sender Is ToolStripMenu025g Then radResolution2.Checked = True Else radResolution1.Checked = True
     End Sub
 #End Region
 

@@ -373,6 +373,11 @@ Partial Public Class frmCAM
         SalvaToolStripButton_Click(New Object, New System.EventArgs)
     End Sub
 
+    Private Sub EsciToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EsciToolStripMenuItem.Click
+        ' Closes as the close box does, so frmCAM_Closing asks to save unsaved changes.
+        Me.Close()
+    End Sub
+
     Private Sub SalvaconnomeToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SalvaconnomeToolStripMenuItem.Click
 
         SaveFileDialog1.ShowDialog()
@@ -476,12 +481,14 @@ Partial Public Class frmCAM
         End Select
 
         ' The form is recreated so that its controls load their resources under the new UI
-        ' culture.
+        ' culture. The new form becomes the default instance (frmCAM.X) that the dialogs and the
+        ' Shared subs use, and it opens before this one closes, so the program goes on.
+        frm = New frmCAM
+        My.Forms.m_frmCAM = frm
+        frm.Show()
+
         Me.Dispose()
         Me.Close()
-
-        frm = New frmCAM
-        frm.Show()
 
     End Sub
 

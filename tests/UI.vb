@@ -15,7 +15,7 @@ Module UI
                                 Catch ex As Exception
                                     err = ex
                                 Finally
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                         If TypeOf f Is HR820_SW.frmCAM Then CType(f, HR820_SW.frmCAM).CambioLinguaInCorso = True
                                         f.Dispose()
                                     Next
