@@ -41,15 +41,24 @@ Module Messaggi
 
     ''' <summary>
     ''' The five-character limit appears here only as wording in the prompt; this module holds no
-    ''' check of the length.
+    ''' check of the length. This text and the copy, paste and shift texts are built at each call,
+    ''' so they name the way in ActualCol at that time.
     ''' </summary>
-    Public msg_WAY_RENAME() As String = {"Type the new name of WAY" & ActualCol & "." & vbLf & "(max 5 chars)", "Scrivere il nuovo nome della camma " & ActualCol & "." & vbLf & "(max 5 caratteri)", "Schreiben Sie den neuen Namen der Kamera" & ActualCol & "." & vbLf & "(max 5 chars)", "Type the new WAY" & ActualCol & " name." & vbLf & "(max 5 chars)"}
+    Public Function msg_WAY_RENAME(ByVal Lingua As Integer) As String
+        Return (New String() {"Type the new name of WAY" & ActualCol & "." & vbLf & "(max 5 chars)", "Scrivere il nuovo nome della camma " & ActualCol & "." & vbLf & "(max 5 caratteri)", "Schreiben Sie den neuen Namen der Kamera" & ActualCol & "." & vbLf & "(max 5 chars)", "Type the new WAY" & ActualCol & " name." & vbLf & "(max 5 chars)"})(Lingua)
+    End Function
     Public msg_WAY_CLEAR() As String = {"Set to 0 whole WAY?", "Impostare a 0 tutta la camma?", "Stellen Sie die gesamte Kamera auf 0?", "Establecer toda la cámara a 0?"}
     Public msg_WAY_SET() As String = {"Set to 1 whole WAY?", "Impostare a 1 tutta la camma?", "Stellen Sie die gesamte Kamera auf 1?", "Establecer toda la cámara a 1?"}
     Public msg_WAY_TOGGLE() As String = {"Are you sure to Negate whole WAY?", "Invertire tutta la camma", "Drehen Sie die ganze Kamera um", "Invierta toda la cámara"}
-    Public msg_WAY_COPY() As String = {"WAY #" & ActualCol & " is been correcly copied", "La camma #" & ActualCol & "è stata copiata correttamente", "Die Cam #" & ActualCol & "wurde korrekt kopiert", "La cámara #" & ActualCol & "se copió correctamente"}
-    Public msg_WAY_PASTE() As String = {"Overwrite WAY #" & ActualCol & "?", "Sovrascrivere la camma #" & ActualCol & "?", "Cam überschreiben #" & ActualCol & "?", "Sobrescribir la cámara #" & ActualCol & "?"}
-    Public msg_WAY_SHIFT() As String = {"Enter the number of positions to" & vbLf & " the WAY" & ActualCol & " name.", "Inserire il numero di posizioni da scorrere" & vbLf & " per la camma #" & ActualCol, "Geben Sie die Anzahl der zu scrollenden Positionen ein" & vbLf & " für die cam #" & ActualCol, "Ingrese el número de posiciones para desplazarse" & vbLf & " para la cámara #" & ActualCol}
+    Public Function msg_WAY_COPY(ByVal Lingua As Integer) As String
+        Return (New String() {"WAY #" & ActualCol & " is been correcly copied", "La camma #" & ActualCol & "è stata copiata correttamente", "Die Cam #" & ActualCol & "wurde korrekt kopiert", "La cámara #" & ActualCol & "se copió correctamente"})(Lingua)
+    End Function
+    Public Function msg_WAY_PASTE(ByVal Lingua As Integer) As String
+        Return (New String() {"Overwrite WAY #" & ActualCol & "?", "Sovrascrivere la camma #" & ActualCol & "?", "Cam überschreiben #" & ActualCol & "?", "Sobrescribir la cámara #" & ActualCol & "?"})(Lingua)
+    End Function
+    Public Function msg_WAY_SHIFT(ByVal Lingua As Integer) As String
+        Return (New String() {"Enter the number of positions to" & vbLf & " the WAY" & ActualCol & " name.", "Inserire il numero di posizioni da scorrere" & vbLf & " per la camma #" & ActualCol, "Geben Sie die Anzahl der zu scrollenden Positionen ein" & vbLf & " für die cam #" & ActualCol, "Ingrese el número de posiciones para desplazarse" & vbLf & " para la cámara #" & ActualCol})(Lingua)
+    End Function
     Public msg_WRONG_CHANNEL() As String = {"Selected WAY is assigned to another channel", "La camma selezionata è già assegnata ad un altro canale", "Die ausgewählte Kamera ist bereits einem anderen Kanal zugeordnet", "La cámara seleccionada ya está asignada a otro canal"}
     ''' <summary>
     ''' Angle mode at 0.25° per step gives 360 / 0.25 = 1440 positions per turn, against 8192 steps

@@ -422,6 +422,11 @@ Partial Public Class frmCAM
 
                 RowsNumber = Lines(3)
 
+                ' The way names stand on lines 6 to 13, where Save writes them.
+                For n = 0 To gColsNumber - 1
+                    ArrayColButton(n).Text = Lines(6 + n)
+                Next
+
                 For n = 0 To RowsNumber - 1
                     For j = 0 To gColsNumber - 1
                         ' Mid returns "0" or "1", and Visual Basic's string-to-Boolean conversion

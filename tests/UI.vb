@@ -65,7 +65,7 @@ Module UI
                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                     If todo.Count = 0 OrElse Not f.Modal OrElse Not f.Visible Then Continue For
                                     Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                    said.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
+                                    said.Add(If(fi Is Nothing, String.Join(" ", f.Controls.OfType(Of Label).Select(Function(l) l.Text)), CStr(fi.GetValue(f))))
                                     Dim stepText = todo.Dequeue()
                                     If stepText.Contains(">") Then
                                         Dim field = f.Controls.Cast(Of Control).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
@@ -78,6 +78,42 @@ Module UI
                             End Sub
         tm.Start()
         Return said
+    End Function
+
+    ''' <summary>Runs xdotool, a real mouse or key action on the test's display, while the forms run.</summary>
+    Public Sub Xdo(ByVal args As String)
+        Dim p = Diagnostics.Process.Start("xdotool", args)
+        Do Until p.HasExited
+            Pump(20)
+        Loop
+        Pump(300)
+    End Sub
+
+    ''' <summary>
+    ''' Presses keys on the focused control as the message loop hands them on (PreProcessMessage
+    ''' and so ProcessCmdKey); Application.DoEvents under Mono leaves that step out.
+    ''' </summary>
+    Public Sub Press(ByVal form As Form, ByVal ParamArray keys() As Keys)
+        For Each k In keys
+            Dim focused = form.ActiveControl
+            Do While TypeOf focused Is ContainerControl AndAlso CType(focused, ContainerControl).ActiveControl IsNot Nothing
+                focused = CType(focused, ContainerControl).ActiveControl
+            Loop
+            Dim m = Message.Create(focused.Handle, &H100, New IntPtr(k), IntPtr.Zero)
+            focused.PreProcessMessage(m)
+            Pump(50)
+        Next
+    End Sub
+
+    ''' <summary>The screen position of a control's centre, for xdotool.</summary>
+    Public Function OnScreen(ByVal c As Control) As String
+        Dim p = c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2))
+        Return p.X & " " & p.Y
+    End Function
+
+    ''' <summary>The grid's cell button of visible row r and way w.</summary>
+    Public Function Cell(ByVal f As HR820_SW.frmCAM, ByVal r As Integer, ByVal w As Integer) As Button
+        Return CType(f.panelCAM.Controls("Cell" & Format(r, "00") & w), Button)
     End Function
 
     Public Function Cells(ByVal f As HR820_SW.frmCAM) As List(Of Button)
