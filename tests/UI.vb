@@ -60,21 +60,24 @@ Module UI
     Public Function Answer(ByVal ParamArray steps() As String) As List(Of String)
         Dim said As New List(Of String)
         Dim todo As New Queue(Of String)(steps)
+        Dim answered As New HashSet(Of Form)
         Dim tm As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                    If todo.Count = 0 OrElse Not f.Modal OrElse Not f.Visible Then Continue For
-                                    Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                    said.Add(If(fi Is Nothing, String.Join(" ", f.Controls.OfType(Of Label).Select(Function(l) l.Text)), CStr(fi.GetValue(f))))
-                                    Dim stepText = todo.Dequeue()
-                                    If stepText.Contains(">") Then
-                                        Dim field = f.Controls.Cast(Of Control).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
-                                        field.Text = stepText.Substring(0, stepText.LastIndexOf(">"))
-                                        stepText = stepText.Substring(stepText.LastIndexOf(">") + 1)
-                                    End If
-                                    f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = stepText).PerformClick()
-                                Next
+                                Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
                                 If todo.Count = 0 Then tm.Stop()
+                                If todo.Count = 0 OrElse f Is Nothing OrElse answered.Contains(f) Then Exit Sub
+                                answered.Add(f)
+                                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                said.Add(If(fi Is Nothing, String.Join(" ", f.Controls.OfType(Of Label).Select(Function(l) l.Text)), CStr(fi.GetValue(f))))
+                                Dim stepText = todo.Dequeue()
+                                If stepText.Contains(">") Then
+                                    Dim field = f.Controls.Cast(Of Control).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
+                                    field.Text = stepText.Substring(0, stepText.LastIndexOf(">"))
+                                    stepText = stepText.Substring(stepText.LastIndexOf(">") + 1)
+                                End If
+                                ' Clicked from the message loop, so that a box the click opens is answered too.
+                                Dim button = f.Controls.OfType(Of Button).First(Function(x) x.Text.Replace("&", "") = stepText)
+                                f.BeginInvoke(New Action(AddressOf button.PerformClick))
                             End Sub
         tm.Start()
         Return said
