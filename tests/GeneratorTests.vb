@@ -1,0 +1,153 @@
+Imports System.IO
+
+''' <summary>The signal generator dialogs, opened from the main window's special-function buttons.</summary>
+Public Class GeneratorTests
+
+    ''' <summary>Types a value into a dialog's text box and confirms it with Enter.</summary>
+    Private Shared Sub Enter(ByVal dialog As Form, ByVal box As TextBox, ByVal value As String)
+        box.Focus()
+        box.Text = value
+        Press(dialog, Keys.Enter)
+    End Sub
+
+    <Fact>
+    Public Sub IncrementalWritesABAndZIntoTheChosenWays()
+        RunUI(Sub()
+                  Dim f = MainWindow()
+                  f.btnENC_INC.PerformClick()
+                  Pump(300)
+                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_INC
+                  Dim said = Answer("OK", "OK", "OK", "Yes")
+                  Enter(d, d.txtPPR, "0")
+                  Assert.Equal("00001", d.txtPPR.Text)
+                  Enter(d, d.txtPPR, "5000")
+                  Assert.Equal("02048", d.txtPPR.Text)
+                  Assert.Equal({"Min PPR: 1", "Max PPR: 2048"}, said.ToArray())
+                  ' A way chosen twice is refused and the choice goes back.
+                  d.cmbWAY1.SelectedIndex = 0
+                  Assert.Equal(HR820_SW.Messaggi.msg_WRONG_CHANNEL(0), said(2))
+                  Assert.Equal(1, d.cmbWAY1.SelectedIndex)
+                  d.cmbWAY2.SelectedIndex = 5
+                  Enter(d, d.txtPPR, "1024")
+                  d.btnOK.PerformClick()
+                  ' 8192 rows / (1024 PPR * 4 states) = 2 rows a state; Z is high at A and B.
+                  Assert.Equal({False, False, False, False, True, True, True, True, False}, Enumerable.Range(0, 9).Select(Function(i) f.EPROM_BIN(i, 0)).ToArray())
+                  Assert.Equal({False, False, True, True, True, True, False, False, False}, Enumerable.Range(0, 9).Select(Function(i) f.EPROM_BIN(i, 1)).ToArray())
+                  Assert.Equal({False, False, False, False, True, True, False, False, False}, Enumerable.Range(0, 9).Select(Function(i) f.EPROM_BIN(i, 5)).ToArray())
+                  Assert.False(f.EPROM_BIN(4, 2))
+                  Assert.Equal({"A1024", "B1024", "WAY2", "WAY3", "WAY4", "Z1024"}, f.panelCol.Controls.OfType(Of Button).Take(6).Select(Function(b) b.Text).ToArray())
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub IncrementalMonoDirectionAndAngleMode()
+        RunUI(Sub()
+                  Dim f = MainWindow()
+                  f.btnENC_INC.PerformClick()
+                  Pump(300)
+                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_INC
+                  Dim said = Answer("OK", "Yes", "Yes", "OK")
+                  d.ckMono.Checked = True
+                  Assert.Equal(8, d.cmbWAY1.SelectedIndex)
+                  Enter(d, d.txtPPR, "9999")
+                  Assert.Equal("04096", d.txtPPR.Text)
+                  d.btnLeading.PerformClick()
+                  d.btnOK.PerformClick()
+                  ' Mono: A toggles every 8192 / (4096 * 2) = 1 row; Z 180 is high in state 1 only.
+                  Assert.Equal({False, True, False, True}, Enumerable.Range(0, 4).Select(Function(i) f.EPROM_BIN(i, 0)).ToArray())
+                  Assert.Equal({False, True, False, False}, Enumerable.Range(0, 4).Select(Function(i) f.EPROM_BIN(i, 2)).ToArray())
+                  Assert.Equal("WAY1", f.panelCol.Controls(1).Text)
+
+                  ' In ANGLE mode Add is refused.
+                  f.radResolution2.PerformClick()
+                  f.btnENC_INC.Enabled = True
+                  d.btnOK.PerformClick()
+                  Assert.Equal(HR820_SW.Messaggi.msg_WRONG_RESOLUTION(0), said(3))
+                  Assert.False(d.btnOK.Enabled)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HallWritesH1ToH3()
+        RunUI(Sub()
+                  Dim f = MainWindow()
+                  f.btnENC_HALL.PerformClick()
+                  Pump(300)
+                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_HALL
+                  Dim said = Answer("OK", "OK", "Yes", "Yes")
+                  Enter(d, d.txtPPR, "1")
+                  Assert.Equal("00002", d.txtPPR.Text)
+                  Enter(d, d.txtPPR, "65")
+                  Assert.Equal("00064", d.txtPPR.Text)
+                  Enter(d, d.txtPPR, "3")
+                  Assert.Equal("00002", d.txtPPR.Text)
+                  Assert.Equal({"Min poles: 2", "Max poles: 64"}, said.ToArray())
+                  d.btnOK.PerformClick()
+                  ' 2 poles: 8192 / 6 rows a state; H1, H2 and H3 are each high for three states.
+                  Dim state = Function(s As Integer) Enumerable.Range(0, 3).Select(Function(w) f.EPROM_BIN(s * 1366, w)).ToArray()
+                  Assert.Equal({True, False, False}, state(0))
+                  Assert.Equal({True, True, False}, state(1))
+                  Assert.Equal({False, True, True}, state(3))
+                  Assert.Equal({False, False, True}, state(4))
+                  Assert.Equal({"H1", "H2", "H3"}, f.panelCol.Controls.OfType(Of Button).Take(3).Select(Function(b) b.Text).ToArray())
+                  ' H3-H2-H1 runs the states backwards.
+                  d.btnLeading.PerformClick()
+                  d.btnOK.PerformClick()
+                  Assert.Equal({False, False, True}, state(1))
+                  Assert.Equal({True, True, False}, state(4))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AbsoluteWritesTheCodeBitsIntoD0ToD7()
+        RunUI(Sub()
+                  Dim f = MainWindow()
+                  f.btnENC_ABS.PerformClick()
+                  Pump(300)
+                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_ABS
+                  Dim said = Answer("OK", "Yes", "OK", "Yes")
+                  Enter(d, d.txtPPR, "300")
+                  Assert.Equal("00256", d.txtPPR.Text)
+                  Assert.Equal("Max: 256", said(0))
+                  d.btnOK.PerformClick()
+                  ' 256 codes: 32 rows each; row 160 holds code 5.
+                  Assert.Equal({True, False, True, False, False, False, False, False}, Enumerable.Range(0, 8).Select(Function(w) f.EPROM_BIN(160, w)).ToArray())
+                  Assert.Equal("D7", f.panelCol.Controls(7).Text)
+
+                  ' GRAY, counter-clockwise, 5 positions: 3 bits, the others marked X.
+                  d.btnCode.PerformClick()
+                  Enter(d, d.txtPPR, "5")
+                  Dim bitWay = Function(b As Integer) CType(d.grpChannel.Controls("cmbWayD" & b), ComboBox)
+                  Assert.Equal(8, bitWay(3).SelectedIndex)
+                  Assert.False(bitWay(3).Enabled)
+                  bitWay(2).SelectedIndex = 0
+                  Assert.Equal(HR820_SW.Messaggi.msg_WRONG_CHANNEL(0), said(2))
+                  Assert.Equal(2, bitWay(2).SelectedIndex)
+                  d.btnLeading.PerformClick()
+                  d.btnOK.PerformClick()
+                  ' Row 0 counts down from code 4, whose Gray code is 6.
+                  Assert.Equal({False, True, True}, Enumerable.Range(0, 3).Select(Function(w) f.EPROM_BIN(0, w)).ToArray())
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AbsoluteBcdCodes()
+        RunUI(Sub()
+                  Dim f = MainWindow()
+                  f.btnENC_ABS.PerformClick()
+                  Pump(300)
+                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_ABS
+                  Dim said = Answer("OK", "Yes")
+                  d.btnCode.PerformClick()
+                  d.btnCode.PerformClick()
+                  Assert.Equal("BCD  0...N-1", d.btnCode.Text)
+                  Assert.Equal("Max: 99", said(0))
+                  Enter(d, d.txtPPR, "20")
+                  d.btnCode.PerformClick()
+                  d.btnOK.PerformClick()
+                  ' BCD 1..N with 20 codes: rows 8192 / 20 apart; code 12 reads 0x13 after the +1.
+                  Dim row = CInt(Math.Ceiling(12 * 8192 / 20))
+                  Assert.Equal({True, True, False, False, True}, Enumerable.Range(0, 5).Select(Function(w) f.EPROM_BIN(row, w)).ToArray())
+              End Sub)
+    End Sub
+End Class
