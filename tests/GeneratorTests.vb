@@ -150,4 +150,118 @@ Public Class GeneratorTests
                   Assert.Equal({True, True, False, False, True}, Enumerable.Range(0, 5).Select(Function(w) f.EPROM_BIN(row, w)).ToArray())
               End Sub)
     End Sub
+
+    Private Shared Function Custom(ByVal f As HR820_SW.frmCAM) As HR820_SW.frmENC_CUSTOM
+        f.btnENC_CUSTOM.PerformClick()
+        Pump(300)
+        Return HR820_SW.My.MyProject.Forms.frmENC_CUSTOM
+    End Function
+
+    Private Shared Sub SetRange(ByVal d As HR820_SW.frmENC_CUSTOM, ByVal start As String, ByVal [end] As String, ByVal button As Button)
+        d.txtStart.Text = start
+        d.txtEnd.Text = [end]
+        button.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub CustomSignalIsDrawnViewedAndAddedIntoTheChosenWay()
+        RunUI(Sub()
+                  Dim f = MainWindow()
+                  Dim d = Custom(f)
+                  SetRange(d, "100", "200", d.btnSet1)
+                  Assert.True(f.EPROM_CUSTOM(100) And f.EPROM_CUSTOM(200) And Not f.EPROM_CUSTOM(99) And Not f.EPROM_CUSTOM(201))
+                  Assert.EndsWith("*", d.Text)
+                  ' An end below the start wraps through position 0.
+                  SetRange(d, "8100", "5", d.btnSet1)
+                  Assert.True(f.EPROM_CUSTOM(8191) And f.EPROM_CUSTOM(0) And f.EPROM_CUSTOM(5) And Not f.EPROM_CUSTOM(6))
+                  SetRange(d, "0", "150", d.btnSet0)
+                  Assert.False(f.EPROM_CUSTOM(5) Or f.EPROM_CUSTOM(150))
+
+                  Dim said = Answer("Yes", "Yes", "Yes")
+                  d.cmbWAY.SelectedIndex = 3
+                  d.btnOK.PerformClick()
+                  Assert.True(f.EPROM_BIN(151, 3) And f.EPROM_BIN(8191, 3) And Not f.EPROM_BIN(150, 3))
+                  Assert.Equal("CUST3", f.panelCol.Controls(3).Text)
+                  d.btnClear.PerformClick()
+                  Assert.False(f.EPROM_CUSTOM(8191))
+                  d.cmbWayGet.SelectedIndex = 3
+                  d.btnGet.PerformClick()
+                  Assert.True(f.EPROM_CUSTOM(151) And Not f.EPROM_CUSTOM(150))
+
+                  ' Zoom and pan: keys, wheel, Ctrl+wheel, double click.
+                  Dim field = Function(name As String) CInt(GetType(HR820_SW.frmENC_CUSTOM).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d))
+                  Press(d, Keys.Up)
+                  Assert.Equal(200, field("ZoomValue"))
+                  Press(d, Keys.Left)
+                  Assert.Equal(1024, field("posToShowMid"))
+                  Xdo("mousemove " & OnScreen(d.txtStart) & " click 1")
+                  Xdo("mousemove " & OnScreen(d.pbWaveform) & " click 4")
+                  Assert.Equal(1024 + 64, field("posToShowMid"))
+                  Xdo("keydown ctrl click 4 keyup ctrl")
+                  Assert.Equal(400, field("ZoomValue"))
+                  Xdo("click --repeat 2 1")
+                  Assert.Equal(0, field("posToShowMid"))
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CustomSignalCsvExportAndImportGiveTheSameSignal()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "hr820-test.csv")
+        File.Delete(path)
+        RunUI(Sub()
+                  Dim f = MainWindow()
+                  Dim d = Custom(f)
+                  SetRange(d, "0", "0", d.btnSet1)
+                  SetRange(d, "100", "200", d.btnSet1)
+                  SetRange(d, "8000", "8191", d.btnSet1)
+                  Dim signal = CType(f.EPROM_CUSTOM.Clone(), Boolean())
+                  Dim said = Answer(path & ">Save", "Yes", path & ">Open", "OK")
+                  d.btnExportData.PerformClick()
+                  Assert.Contains("'100','200','1'", File.ReadAllLines(path))
+                  d.btnClear.PerformClick()
+                  d.btnImportData.PerformClick()
+                  Assert.Equal(HR820_SW.Messaggi.msg_CSV_LOADED(0), said(3))
+                  Assert.Equal(signal, f.EPROM_CUSTOM)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CustomSignalInQuarterDegrees()
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "hr820-test-angle.csv")
+        File.Delete(path)
+        RunUI(Sub()
+                  Dim f = MainWindow()
+                  Dim d = Custom(f)
+                  Dim said = Answer("Yes", "Yes", "Yes", path & ">Save", path & ">Open", "OK", "Yes", "No", "Yes")
+                  d.radModeAngle.PerformClick()
+                  Assert.Equal("359.75", d.txtEnd.Text)
+                  ' Degrees: 10 to 20 sets the quarter positions 40 to 79.
+                  SetRange(d, "10", "20", d.btnSet1)
+                  Assert.True(f.EPROM_CUSTOM(40) And f.EPROM_CUSTOM(79) And Not f.EPROM_CUSTOM(39) And Not f.EPROM_CUSTOM(80))
+                  ' Added on the 8192 grid the signal is stretched and named CANG.
+                  d.cmbWAY.SelectedIndex = 2
+                  d.btnOK.PerformClick()
+                  Assert.True(f.EPROM_BIN(300, 2) And Not f.EPROM_BIN(200, 2) And Not f.EPROM_BIN(460, 2))
+                  Assert.Equal("CANG2", f.panelCol.Controls(2).Text)
+
+                  ' With the CAM view in ANGLE mode too, it goes in as it is, named CUST.
+                  f.radResolution2.PerformClick()
+                  SetRange(d, "10", "20", d.btnSet1)
+                  Dim signal = CType(f.EPROM_CUSTOM.Clone(), Boolean())
+                  d.btnExportData.PerformClick()
+                  SetRange(d, "0", "359.75", d.btnSet0)
+                  d.btnImportData.PerformClick()
+                  Assert.Equal(signal, f.EPROM_CUSTOM)
+                  d.btnOK.PerformClick()
+                  Assert.True(f.EPROM_BIN(40, 2) And f.EPROM_BIN(79, 2) And Not f.EPROM_BIN(80, 2))
+                  Assert.Equal("CUST2", f.panelCol.Controls(2).Text)
+
+                  ' Unsaved edits: No keeps the dialog open, Yes closes it.
+                  d.btnCancel.PerformClick()
+                  Assert.Equal(HR820_SW.Messaggi.msg_CUSTOM_UNSAVED(0), said(7))
+                  Assert.True(d.Visible)
+                  d.btnCancel.PerformClick()
+                  Assert.True(d.IsDisposed)
+              End Sub)
+    End Sub
 End Class
