@@ -72,9 +72,7 @@ Public Class FileModeAndTipsTests
                   Assert.True(f.ToolTip1.Active)
                   f.ckTips.Checked = False
                   Assert.False(f.ToolTip1.Active)
-                  f.btnENC_HALL.PerformClick()
-                  Pump(300)
-                  Dim hall = HR820_SW.My.MyProject.Forms.frmENC_HALL
+                  Dim hall = Opened(Of HR820_SW.frmENC_HALL)(f.btnENC_HALL)
                   Assert.False(hall.ckTips.Checked)
                   Assert.False(hall.ToolTip1.Active)
               End Sub)

@@ -14,9 +14,7 @@ Public Class GeneratorTests
     Public Sub IncrementalWritesABAndZIntoTheChosenWays()
         RunUI(Sub()
                   Dim f = MainWindow()
-                  f.btnENC_INC.PerformClick()
-                  Pump(300)
-                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_INC
+                  Dim d = Opened(Of HR820_SW.frmENC_INC)(f.btnENC_INC)
                   Dim said = Answer("OK", "OK", "OK", "Yes")
                   Enter(d, d.txtPPR, "0")
                   Assert.Equal("00001", d.txtPPR.Text)
@@ -43,9 +41,7 @@ Public Class GeneratorTests
     Public Sub IncrementalMonoDirectionAndAngleMode()
         RunUI(Sub()
                   Dim f = MainWindow()
-                  f.btnENC_INC.PerformClick()
-                  Pump(300)
-                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_INC
+                  Dim d = Opened(Of HR820_SW.frmENC_INC)(f.btnENC_INC)
                   Dim said = Answer("OK", "Yes", "Yes", "OK")
                   d.ckMono.Checked = True
                   Assert.Equal(8, d.cmbWAY1.SelectedIndex)
@@ -71,9 +67,7 @@ Public Class GeneratorTests
     Public Sub HallWritesH1ToH3()
         RunUI(Sub()
                   Dim f = MainWindow()
-                  f.btnENC_HALL.PerformClick()
-                  Pump(300)
-                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_HALL
+                  Dim d = Opened(Of HR820_SW.frmENC_HALL)(f.btnENC_HALL)
                   Dim said = Answer("OK", "OK", "Yes", "Yes")
                   Enter(d, d.txtPPR, "1")
                   Assert.Equal("00002", d.txtPPR.Text)
@@ -102,9 +96,7 @@ Public Class GeneratorTests
     Public Sub AbsoluteWritesTheCodeBitsIntoD0ToD7()
         RunUI(Sub()
                   Dim f = MainWindow()
-                  f.btnENC_ABS.PerformClick()
-                  Pump(300)
-                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_ABS
+                  Dim d = Opened(Of HR820_SW.frmENC_ABS)(f.btnENC_ABS)
                   Dim said = Answer("OK", "Yes", "OK", "Yes")
                   Enter(d, d.txtPPR, "300")
                   Assert.Equal("00256", d.txtPPR.Text)
@@ -134,9 +126,7 @@ Public Class GeneratorTests
     Public Sub AbsoluteBcdCodes()
         RunUI(Sub()
                   Dim f = MainWindow()
-                  f.btnENC_ABS.PerformClick()
-                  Pump(300)
-                  Dim d = HR820_SW.My.MyProject.Forms.frmENC_ABS
+                  Dim d = Opened(Of HR820_SW.frmENC_ABS)(f.btnENC_ABS)
                   Dim said = Answer("OK", "Yes")
                   d.btnCode.PerformClick()
                   d.btnCode.PerformClick()
@@ -152,9 +142,7 @@ Public Class GeneratorTests
     End Sub
 
     Private Shared Function Custom(ByVal f As HR820_SW.frmCAM) As HR820_SW.frmENC_CUSTOM
-        f.btnENC_CUSTOM.PerformClick()
-        Pump(300)
-        Return HR820_SW.My.MyProject.Forms.frmENC_CUSTOM
+        Return Opened(Of HR820_SW.frmENC_CUSTOM)(f.btnENC_CUSTOM)
     End Function
 
     Private Shared Sub SetRange(ByVal d As HR820_SW.frmENC_CUSTOM, ByVal start As String, ByVal [end] As String, ByVal button As Button)

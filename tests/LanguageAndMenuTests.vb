@@ -5,10 +5,9 @@ Public Class LanguageAndMenuTests
     Public Sub LanguageSwitchRebuildsTheWindowThatTheDialogsThenWriteInto()
         RunUI(Sub()
                   Dim first = MainWindow()
-                  first.ItalianoToolStripMenuItem.PerformClick()
-                  Pump(300)
-                  Dim f = HR820_SW.My.MyProject.Forms.frmCAM
+                  Dim f = Opened(Of HR820_SW.frmCAM)(first.ItalianoToolStripMenuItem)
                   Assert.True(first.IsDisposed)
+                  Assert.Same(f, HR820_SW.My.MyProject.Forms.frmCAM)
                   Assert.True(f.Visible)
                   Assert.Equal("Connetti", f.btnConnect.Text)
                   Assert.Equal("Collega ENCODER", f.ToolTip1.GetToolTip(f.btnConnect))
@@ -22,13 +21,9 @@ Public Class LanguageAndMenuTests
                   Assert.Equal("A2048", f.panelCol.Controls(0).Text)
                   Assert.True(f.EPROM_BIN(2, 0))
 
-                  f.DeutschToolStripMenuItem.PerformClick()
-                  Pump(300)
-                  f = HR820_SW.My.MyProject.Forms.frmCAM
+                  f = Opened(Of HR820_SW.frmCAM)(f.DeutschToolStripMenuItem)
                   Assert.Equal("Verbinden", f.btnConnect.Text)
-                  f.EnglishToolStripMenuItem.PerformClick()
-                  Pump(300)
-                  f = HR820_SW.My.MyProject.Forms.frmCAM
+                  f = Opened(Of HR820_SW.frmCAM)(f.EnglishToolStripMenuItem)
                   Assert.Equal("Connect", f.btnConnect.Text)
                   Assert.Equal("Connect to ENCODER", f.ToolTip1.GetToolTip(f.btnConnect))
               End Sub)

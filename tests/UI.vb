@@ -36,6 +36,13 @@ Module UI
         Return f
     End Function
 
+    ''' <summary>Clicks a button or menu item and returns the window of type T that it opened.</summary>
+    Public Function Opened(Of T As Form)(ByVal clicked As Object) As T
+        clicked.PerformClick()
+        Pump(300)
+        Return Application.OpenForms.OfType(Of T).Last()
+    End Function
+
     Public Sub Pump(ByVal ms As Integer)
         Dim sw = Diagnostics.Stopwatch.StartNew()
         Do
