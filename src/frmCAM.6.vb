@@ -262,7 +262,9 @@ Partial Public Class frmCAM
                         EPROM_BIN(i, j) = 0
                     Next
                 Next
-                ' The table is cleared before it is rebuilt for the new row count.
+                ' The table is cleared before it is rebuilt for the new row count, and the view
+                ' starts again at row 0, inside the new table.
+                gStartRowToShow = 0
                 Table_Inizialize()
                 FormText_Update()
                 ' ZoomValue is already at the minimum, so halving falls to the else branch. That
@@ -395,9 +397,10 @@ Partial Public Class frmCAM
                         If Posizione < 2 Then CANZ = True Else CANZ = False
                 End Select
             Else
-                ' Z is recomputed only for states 2 to 5, the first full cycle after state 0.
-                ' Index 90 keeps the single state with A and B both high, and 180 keeps the two
-                ' states with A high. B has already been inverted for "BA" at this point.
+                ' Z can be high only in states 2 to 5, the first full cycle after state 0, and is
+                ' low on every other row. Index 90 keeps the single state with A and B both high,
+                ' and 180 keeps the two states with A high. B has already been inverted for "BA"
+                ' at this point.
                 If Posizione >= 2 And Posizione <= 5 Then
                     Select Case Index
                         Case 90
@@ -413,6 +416,8 @@ Partial Public Class frmCAM
                         Case 360
                             CANZ = True
                     End Select
+                Else
+                    CANZ = False
                 End If
             End If
 

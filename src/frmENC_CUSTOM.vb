@@ -634,7 +634,7 @@ Public Class frmENC_CUSTOM
     ' Import way data from CAM view
     Private Sub btnGet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGet.Click
         '
-        response = MsgBox(Messaggi.msg_CUSTOM_MODE(CodiceLingua), (MsgBoxStyle.YesNo + MsgBoxStyle.Question), "")
+        response = MsgBox(Messaggi.msg_CUSTOM_IMPORT(CodiceLingua), (MsgBoxStyle.YesNo + MsgBoxStyle.Question), Messaggi.msg_CUSTOM_IMPORT_TITLE(CodiceLingua))
         If response = MsgBoxResult.Yes Then
             For i = 0 To CUSTOM_RowsNumber - 1
                 ' The selected way's column is copied for the current resolution only.

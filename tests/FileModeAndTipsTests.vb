@@ -15,10 +15,17 @@ Public Class FileModeAndTipsTests
                   Assert.True(f.radResolution1.Checked)
                   Assert.True(f.EPROM_BIN(3, 3))
 
+                  ' Way 3 all high and the view scrolled down: the new table shows from 0°, empty.
+                  For r = 0 To 8191
+                      f.EPROM_BIN(r, 3) = True
+                  Next
+                  Dim p = f.pbCAM.PointToScreen(New Point(f.pbCAM.Width \ 2, 192))
+                  Xdo("mousemove " & p.X & " " & p.Y & " click 1")
                   f.radResolution2.PerformClick()
                   Assert.Equal(1440, f.RowsNumber)
                   Assert.False(f.EPROM_BIN(3, 3))
                   Assert.Equal({"0°", "0.25°", "0.5°", "0.75°", "1°"}, f.panelRow.Controls.OfType(Of Button).Take(5).Select(Function(b) b.Text).ToArray())
+                  Assert.Equal(Cell(f, 0, 2).BackColor, Cell(f, 0, 3).BackColor)
                   Assert.False(f.btnENC_INC.Enabled Or f.btnENC_HALL.Enabled Or f.btnENC_ABS.Enabled)
                   Assert.True(f.btnENC_CUSTOM.Enabled)
               End Sub)

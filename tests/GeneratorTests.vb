@@ -15,7 +15,7 @@ Public Class GeneratorTests
         RunUI(Sub()
                   Dim f = MainWindow()
                   Dim d = Opened(Of HR820_SW.frmENC_INC)(f.btnENC_INC)
-                  Dim said = Answer("OK", "OK", "OK", "Yes")
+                  Dim said = Answer("OK", "OK", "OK", "Yes", "Yes")
                   Enter(d, d.txtPPR, "0")
                   Assert.Equal("00001", d.txtPPR.Text)
                   Enter(d, d.txtPPR, "5000")
@@ -34,6 +34,10 @@ Public Class GeneratorTests
                   Assert.Equal({False, False, False, False, True, True, False, False, False}, Enumerable.Range(0, 9).Select(Function(i) f.EPROM_BIN(i, 5)).ToArray())
                   Assert.False(f.EPROM_BIN(4, 2))
                   Assert.Equal({"A1024", "B1024", "WAY2", "WAY3", "WAY4", "Z1024"}, f.panelCol.Controls.OfType(Of Button).Take(6).Select(Function(b) b.Text).ToArray())
+                  ' Index 270 keeps three of the four states 2 to 5 (A Or B); Z is low on every later row.
+                  d.radZ_270.PerformClick()
+                  d.btnOK.PerformClick()
+                  Assert.Equal({4, 5, 6, 7, 10, 11}, Enumerable.Range(0, 8192).Where(Function(i) f.EPROM_BIN(i, 5)).ToArray())
               End Sub)
     End Sub
 
@@ -174,6 +178,7 @@ Public Class GeneratorTests
                   Assert.False(f.EPROM_CUSTOM(8191))
                   d.cmbWayGet.SelectedIndex = 3
                   d.btnGet.PerformClick()
+                  Assert.Equal(HR820_SW.Messaggi.msg_CUSTOM_IMPORT(0), said(2))
                   Assert.True(f.EPROM_CUSTOM(151) And Not f.EPROM_CUSTOM(150))
 
                   ' Zoom and pan: keys, wheel, Ctrl+wheel, double click.
