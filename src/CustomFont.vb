@@ -20,11 +20,11 @@ Module CustomFont
         Try
             _pfc = New PrivateFontCollection()
             ' AddMemoryFont takes a pointer and a length, so the resource bytes are copied into
-            ' unmanaged memory first.
+            ' unmanaged memory first. The collection reads the font from that memory for as long
+            ' as it is used, so the memory stays allocated.
             Dim fontMemPointer As IntPtr = Marshal.AllocCoTaskMem(My.Resources.SEVEN_SEG_LORROVIA.Length)
             Marshal.Copy(My.Resources.SEVEN_SEG_LORROVIA, 0, fontMemPointer, My.Resources.SEVEN_SEG_LORROVIA.Length)
             _pfc.AddMemoryFont(fontMemPointer, My.Resources.SEVEN_SEG_LORROVIA.Length)
-            Marshal.FreeCoTaskMem(fontMemPointer)
         Catch ex As Exception
         End Try
     End Sub

@@ -207,8 +207,9 @@ Partial Public Class frmCAM
                         Dim IndexRow As Double = Val(Mid(MyCnt.Name, 5, 2))
                         Dim IndexCol As Double = Val(Mid(MyCnt.Name, 7, 1))
                         ' The button colour and the buffer bit are flipped separately, so they
-                        ' stay in step only if the colour matched the bit beforehand.
-                        If MyCnt.BackColor = gOnColor Then
+                        ' stay in step only if the colour matched the bit beforehand. A lit cell
+                        ' of a CANG way shows the angle colour.
+                        If MyCnt.BackColor = gOnColor Or MyCnt.BackColor = gOnAngleColor Then
                             MyCnt.BackColor = gOffColor
                         Else
                             MyCnt.BackColor = gOnColor
@@ -222,10 +223,11 @@ Partial Public Class frmCAM
                         FormText_Update()
                     End If
                 Next
-
+            Case Else
+                ' Tab, letters and shortcuts get the form's normal handling.
+                Return MyBase.ProcessCmdKey(msg, keyData)
         End Select
-        ' Every key except the password box's is swallowed here, so Tab, letters and other
-        ' shortcuts never reach the grid or the menus.
+        ' The keys above are handled here and go no further.
         Return True
     End Function
 

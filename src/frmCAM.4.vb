@@ -330,8 +330,8 @@ Partial Public Class frmCAM
                             FormText_Update()
                         Case 3 'INVERT
                             ' INVERT takes the current state from the button colour, not from
-                            ' EPROM_BIN.
-                            If .BackColor = gOnColor Then
+                            ' EPROM_BIN. A lit cell of a CANG way shows the angle colour.
+                            If .BackColor = gOnColor Or .BackColor = gOnAngleColor Then
                                 .BackColor = gOffColor
                                 If gStartRowToShow + ActualRow < RowsNumber Then
                                     EPROM_BIN(gStartRowToShow + ActualRow, ActualCol) = False

@@ -129,7 +129,9 @@ Partial Public Class frmCAM
                     ' Zero, negative and non-numeric input leave the way unchanged.
                     If Val(res) > 0 Then
                         Me.Cursor = Cursors.WaitCursor
-                        Dim shift_val As Double = Val(res)
+                        ' Whole rows, taken round the table once at most, so every row moves by
+                        ' the same amount.
+                        Dim shift_val As Integer = Int(Val(res)) Mod RowsNumber
                         ' Snapshot the whole way first, because the rotation writes over rows that
                         ' later iterations still need to read.
                         For i = 0 To RowsNumber - 1
@@ -208,7 +210,9 @@ Partial Public Class frmCAM
                         End If
                     Else
                         If EPROM_BIN(EPROM_BIN_CurrentRow, CAMColVal) Then
-                            PBGRaphics.FillRectangle(New SolidBrush(WAY_ColorON(CAMColVal)), xCAM, yCAM, xWidthCAM, yHeightCAM)
+                            Using Pennello As New SolidBrush(WAY_ColorON(CAMColVal))
+                                PBGRaphics.FillRectangle(Pennello, xCAM, yCAM, xWidthCAM, yHeightCAM)
+                            End Using
                         End If
                     End If
                 Else
@@ -222,7 +226,9 @@ Partial Public Class frmCAM
                         End If
                     Else
                         If EPROM_BIN(EPROM_BIN_CurrentRow, CAMColVal) Then
-                            PBGRaphics.FillRectangle(New SolidBrush(WAY_ColorON(CAMColVal)), xCAM, yCAM, xWidthCAM, yHeightCAM)
+                            Using Pennello As New SolidBrush(WAY_ColorON(CAMColVal))
+                                PBGRaphics.FillRectangle(Pennello, xCAM, yCAM, xWidthCAM, yHeightCAM)
+                            End Using
                         End If
                     End If
                 End If
@@ -313,6 +319,8 @@ Partial Public Class frmCAM
         ' The marker is 20 pixels tall and drawn at e.Y - 10, so it sits centred on the cursor.
         PBETIClear.DrawImage(myManager.GetObject("Eti_Sel"), ImageXPos, ImageYPos, ImageWidth, ImageHeight)
         PBETIClear.DrawString(EtichettaSel, VizoneEtichetteFont, VizoneEtichetteBrush, New Rectangle(ImageXPos + 5, ImageYPos, ImageWidth, ImageHeight), VizoneEtichetteFormat)
+        PBETIClear.Dispose()
+        PBGRaphics.Dispose()
 
 
     End Sub

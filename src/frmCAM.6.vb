@@ -336,7 +336,7 @@ Partial Public Class frmCAM
     End Sub
 
     Private Sub panelWAYlabel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles panelWAYlabel.Paint
-        panelWAYlabel.CreateGraphics.DrawImage(myManager.GetObject("Elenco_Connessioni"), New Rectangle(20, 10, panelWAYlabel.Width - 45, panelWAYlabel.Height - 20))
+        e.Graphics.DrawImage(myManager.GetObject("Elenco_Connessioni"), New Rectangle(20, 10, panelWAYlabel.Width - 45, panelWAYlabel.Height - 20))
     End Sub
 
 #End Region

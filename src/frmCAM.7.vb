@@ -21,7 +21,7 @@ Partial Public Class frmCAM
             If Leading = "CW" Then
                 Value = Int(Posit / PPR)
             Else
-                Value = Int((8192 - Posit - 1) / PPR)
+                Value = Int((frmCAM.RowsNumber - Posit - 1) / PPR)
             End If
             If Code = "GRAY" Then
                 Value = BinToGray(Value)
@@ -91,6 +91,13 @@ Partial Public Class frmCAM
 
         Dim Buffer_Count As Integer
         Dim PeekData As String = ""
+
+        ' The port raises this event on a worker thread; the reply is handled on the form's
+        ' thread, which owns the timers and controls it changes.
+        If InvokeRequired Then
+            BeginInvoke(New Action(Sub() SP1_DataReceived(sender, e)))
+            Exit Sub
+        End If
 
         ' Nothing is read until the expected count is buffered. Smaller arrivals stay in the port
         ' buffer for a later event.
@@ -360,9 +367,8 @@ Partial Public Class frmCAM
             COMPortID = COMPortID + 1
             ' Relies on COMPort having been filled by btnConnect_Click.
             SP1.PortName = COMPort(COMPortID)
-            ' From here, a failure to open any port jumps straight to the not-connected handling
-            ' instead of trying the remaining ports.
-            On Error GoTo L0
+            ' A port that cannot be opened gets no reply, so the next tick tries the next port.
+            On Error Resume Next
             SP1.Open()
             fUSB_REQ_CONNECTION()
             xPulse_Search = True
@@ -409,6 +415,8 @@ L0:
             ' reply stops it.
             COMPortID = 0
             SP1.PortName = COMPort(COMPortID)
+            ' A port that cannot be opened gets no reply, and Timer1 goes on to the next port.
+            On Error Resume Next
             SP1.Open()
             fUSB_REQ_CONNECTION()
             xPulse_Search = True

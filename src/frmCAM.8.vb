@@ -260,15 +260,21 @@ Partial Public Class frmCAM
         Dim pwd As UInt32
         ' Empty text leaves PASSWORD at its previous value.
         If txtPWD.Text = "" Then Exit Sub
-        ' Convert.ToUInt32 throws on non-digit text or on values above 4294967295. Leading zeros
-        ' are removed when the text is written back, so "0012" becomes "12".
-        pwd = Convert.ToUInt32(txtPWD.Text)
-        ' The limit is exclusive, so 99999999 itself is cut to 9999999. A ninth digit is dropped:
-        ' 123456789 is shown as 12345678, but PASSWORD still receives the undivided value.
+        ' Text that is not a number up to 4294967295, such as a typed letter, is refused: the box
+        ' goes back to PASSWORD, with the caret at its end. Leading zeros are removed when the
+        ' text is written back, so "0012" becomes "12".
+        If Not UInt32.TryParse(txtPWD.Text, pwd) Then
+            txtPWD.Text = Convert.ToString(PASSWORD)
+            txtPWD.SelectionStart = txtPWD.TextLength
+            Exit Sub
+        End If
+        ' The limit is exclusive, so 99999999 itself is cut to 9999999. A ninth digit is dropped,
+        ' from the box and from PASSWORD: 123456789 becomes 12345678.
         If pwd < 99999999 Then
             txtPWD.Text = Convert.ToString(pwd)
         Else
-            txtPWD.Text = Convert.ToString(pwd \ 10)
+            pwd = pwd \ 10
+            txtPWD.Text = Convert.ToString(pwd)
         End If
         PASSWORD = pwd
 
@@ -394,21 +400,21 @@ Partial Public Class frmCAM
 
     Private Sub OpenFileDialog1_FileOk(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         Dim n As Integer
-        ' There is room for 8209 lines; a longer file runs past the end of the array.
+        ' There is room for 8209 lines, the array grows for a longer file.
         Dim Lines(8208) As String
         Dim j As Object
 
 
         n = 0
-        ' NomeFile is set before the content check, so after an "ENC" or unrecognised file, the
-        ' Save command writes to that path.
-        NomeFile = OpenFileDialog1.FileName
+        ' NomeFile takes the path only for a CAM file, so Save never writes over an "ENC" or
+        ' unrecognised file.
         Dim strmin As StreamReader
 
 
-        strmin = New StreamReader(NomeFile)
+        strmin = New StreamReader(OpenFileDialog1.FileName)
 
         Do While strmin.Peek() <> -1
+            If n > UBound(Lines) Then ReDim Preserve Lines(n)
             Lines(n) = strmin.ReadLine
             n = n + 1
         Loop
@@ -420,6 +426,7 @@ Partial Public Class frmCAM
 
             Case "CAM"
 
+                NomeFile = OpenFileDialog1.FileName
                 RowsNumber = Lines(3)
 
                 ' The way names stand on lines 6 to 13, where Save writes them.
@@ -442,8 +449,10 @@ Partial Public Class frmCAM
             Case "ENC"
 
                 MsgBox(msg_OPEN_File_Error(CodiceLingua), MsgBoxStyle.Exclamation, msg_ATTENTION(CodiceLingua))
+                Exit Sub
 
             Case Else
+                Exit Sub
 
         End Select
 

@@ -909,7 +909,7 @@ Partial Class frmCAM
         '
         'OpenFileDialog1
         '
-        Me.OpenFileDialog1.DefaultExt = "*.xpl"
+        Me.OpenFileDialog1.DefaultExt = "xpl"
         Me.OpenFileDialog1.FileName = "OpenFileDialog1"
         resources.ApplyResources(Me.OpenFileDialog1, "OpenFileDialog1")
         '

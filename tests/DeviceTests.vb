@@ -12,13 +12,22 @@ Public Class DeviceTests
     <Fact>
     Public Sub ConnectFindsTheDeviceAndEnablesTheTransfers()
         Using New Device()
-            RunUI(Sub()
-                      Dim f = MainWindow()
-                      Dim said = Connect(f)
-                      Assert.Contains("Firmware rev:  3", said)
-                      Assert.Contains("resolution: 0" & Format(0.044, ".000") & "°", said)
-                      Assert.True(f.btnWrite.Enabled And f.btnPWD_Read.Enabled And f.btnPWD_Write.Enabled)
-                  End Sub)
+            ' Two ports that can't be opened, listed before the device's: the search goes past them.
+            Dim dead = {"/dev/ttyUSB8", "/dev/ttyUSB9"}
+            For Each port In dead
+                Diagnostics.Process.Start("ln", "-sf /nonexistent " & port).WaitForExit()
+            Next
+            Try
+                RunUI(Sub()
+                          Dim f = MainWindow()
+                          Dim said = Connect(f)
+                          Assert.Contains("Firmware rev:  3", said)
+                          Assert.Contains("resolution: 0" & Format(0.044, ".000") & "°", said)
+                          Assert.True(f.btnWrite.Enabled And f.btnPWD_Read.Enabled And f.btnPWD_Write.Enabled)
+                      End Sub)
+            Finally
+                Diagnostics.Process.Start("rm", "-f " & String.Join(" ", dead)).WaitForExit()
+            End Try
         End Using
     End Sub
 
@@ -73,7 +82,13 @@ Public Class DeviceTests
             RunUI(Sub()
                       Dim f = MainWindow()
                       Connect(f)
-                      f.txtPWD.Text = "12345678"
+                      ' A letter is refused; a ninth digit is dropped, from the box and from what is sent.
+                      f.txtPWD.Text = "12"
+                      f.txtPWD.Text = "12x"
+                      Assert.Equal("12", f.txtPWD.Text)
+                      f.txtPWD.Text = "123456789"
+                      Assert.Equal("12345678", f.txtPWD.Text)
+                      Assert.Equal(12345678UI, GetType(HR820_SW.frmCAM).GetField("PASSWORD", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                       f.btnPWD_Write.PerformClick()
                       WaitUntil(Function() f.btnPWD_Read.Enabled)
                   End Sub)

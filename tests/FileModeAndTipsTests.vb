@@ -33,7 +33,7 @@ Public Class FileModeAndTipsTests
 
     <Fact>
     Public Sub SavedFileOpensAgainWithItsGridAndWayNames()
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "hr820-test.xpl")
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "cam-test.xpl")
         File.Delete(path)
         RunUI(Sub()
                   Dim f = MainWindow()
@@ -60,15 +60,18 @@ Public Class FileModeAndTipsTests
 
     <Fact>
     Public Sub AnEncoderFileIsRefused()
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "hr820-test-enc.xpl")
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "cam-test-enc.xpl")
         File.WriteAllLines(path, {"ENC File", "", "#Resolution#", "1024"})
         RunUI(Sub()
                   Dim f = MainWindow()
                   f.EPROM_BIN(5, 5) = True
-                  Dim said = Answer(path & ">Open", "OK")
+                  Dim said = Answer(path & ">Open", "OK", "Cancel")
                   f.ApriToolStripMenuItem.PerformClick()
                   Assert.Equal(HR820_SW.Messaggi.msg_OPEN_File_Error(0), said(1))
                   Assert.True(f.EPROM_BIN(5, 5))
+                  ' Save asks for a name, and the refused file stays as it was.
+                  f.SalvaToolStripButton.PerformClick()
+                  Assert.Equal("ENC File", File.ReadAllLines(path)(0))
               End Sub)
     End Sub
 

@@ -43,6 +43,9 @@ Public Class GridTests
                   Assert.False(f.EPROM_BIN(7, 1))
                   Assert.False(f.EPROM_BIN(6, 1))
                   Assert.True(f.EPROM_BIN(31, 1))
+                  ' Any other key goes on to the form: Tab moves the focus off the cell.
+                  Press(f, Keys.Tab)
+                  Assert.False(Cell(f, 31, 1).Focused)
               End Sub)
     End Sub
 
