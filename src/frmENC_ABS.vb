@@ -92,11 +92,12 @@ Public Class frmENC_ABS
 
 
     Private Sub BitAssignment_Update()
-        Dim Numero As Integer = Int(txtPPR.Text)
+        Dim Numero As Integer = Int(txtPPR.Text) - 1
         Dim Risultato = ""
         Dim i, NumBit
-        ' Builds gColsNumber + 1 binary digits of the resolution, least significant first. E.g. 5
-        ' with gColsNumber 8 gives "101000000", so NumBit below is 3.
+        ' Builds gColsNumber + 1 binary digits of the highest code N - 1, least significant first.
+        ' E.g. 5 with gColsNumber 8 gives 4, "001000000", so NumBit below is 3; 8 gives 7 and 3
+        ' bits. NumBit is at least 1.
         For i = 0 To frmCAM.gColsNumber
             Risultato = Risultato & Convert.ToString(Numero Mod 2)
             Numero = Numero \ 2
@@ -129,7 +130,7 @@ Public Class frmENC_ABS
                     NumBit = 8
             End Select
         Else
-            NumBit = Risultato.LastIndexOf("1") + 1
+            NumBit = Math.Max(Risultato.LastIndexOf("1") + 1, 1)
         End If
 
         For i = 0 To frmCAM.gColsNumber - 1
@@ -178,8 +179,10 @@ Public Class frmENC_ABS
         Next
 
         ' Every call resets the mapping to bit i -> way i and marks unused bits X, so changing
-        ' resolution or code discards manual assignments. After Load, these assignments raise
-        ' WAY_ComboBoxIndexChanged with TestFlag True and pass through its duplicate check.
+        ' resolution or code discards manual assignments. TestFlag is cleared meanwhile, so
+        ' WAY_ComboBoxIndexChanged does not check these assignments against the old ones.
+        Dim Flag = TestFlag
+        TestFlag = False
         For i = 0 To frmCAM.gColsNumber - 1
             If i > NumBit - 1 Then
                 ArrayWayCombo(i).Enabled = False
@@ -196,6 +199,7 @@ Public Class frmENC_ABS
                 ArrayWayLabel(i).Font = New Font("Calibri", 9, FontStyle.Bold)
             End If
         Next
+        TestFlag = Flag
 
 
     End Sub
@@ -323,6 +327,7 @@ Public Class frmENC_ABS
                             ' restored way and set the flag back.
                             TestFlag = False
                             ActualBox.SelectedIndex = ABS_WAY(Cosa)
+                            If ActualBox.SelectedIndex = 8 Then ArrayWayLabel(Cosa).Font = New Font("Calibri", 9, FontStyle.Strikeout)
                             Exit For
                         End If
                     End If

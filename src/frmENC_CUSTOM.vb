@@ -257,10 +257,12 @@ Public Class frmENC_CUSTOM
         End If
 
         Select Case e.KeyChar
-            Case "."
-                ' A typed "." becomes ",", and only one comma is allowed in the box.
-                If InStr(1, sender.text, ",", CompareMethod.Text) = 0 Then
-                    e.KeyChar = ","
+            Case ".", ","
+                ' A typed "." or "," becomes the decimal mark of the current culture, which
+                ' Convert.ToDouble reads, and only one is allowed in the box.
+                Dim Separatore As String = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+                If InStr(1, sender.text, Separatore, CompareMethod.Text) = 0 Then
+                    e.KeyChar = Separatore
                     e.Handled = False
                     sender.text = sender.text
                 Else
@@ -741,8 +743,10 @@ Public Class frmENC_CUSTOM
             Else
                 If frmCAM.EPROM_CUSTOM(inizio) = frmCAM.EPROM_CUSTOM(i) Then
                     ' The last run is written with end 0. Import treats an end below its start as
-                    ' running to the last position, so the run wraps to the end of the table.
-                    RiccoTest = "'" & Convert.ToString(inizio / AngleMod, Cultura) & "','" & 0 & "','" & Convert.ToByte(frmCAM.EPROM_CUSTOM(inizio)) & "'"
+                    ' running to the last position, so the run wraps to the end of the table. A
+                    ' run from position 0 has no end below its start, so it is written with its
+                    ' real end.
+                    RiccoTest = "'" & Convert.ToString(inizio / AngleMod, Cultura) & "','" & If(inizio = 0, Convert.ToString((i + 1 - PosStart) / AngleMod, Cultura), "0") & "','" & Convert.ToByte(frmCAM.EPROM_CUSTOM(inizio)) & "'"
                     sw.WriteLine(RiccoTest)
                 Else
                     RiccoTest = "'" & Convert.ToString(inizio / AngleMod, Cultura) & "','" & Convert.ToString((i - PosStart) / AngleMod, Cultura) & "','" & Convert.ToByte(frmCAM.EPROM_CUSTOM(inizio)) & "'"
@@ -815,12 +819,16 @@ Public Class frmENC_CUSTOM
 
                     Dim fileField() = fileCSV(i).Split(","c)
                     Dim fileRES = fileField.Select(Function(field) field).ToArray
+                    ' A blank or short row holds no run.
+                    If fileRES.Length < 3 Then Continue For
 
                     curOUT = (Factor * Val(fileRES(0).Trim("'"c)))
                     ending = (Factor * Val(fileRES(1).Trim("'"c)) - Zero)
                     ' An end below the start is the wrap marker the export writes for the final
                     ' run.
                     If ending < curOUT Then ending = CUSTOM_RowsNumber - 1
+                    ' Positions past the table are not loaded.
+                    If ending > CUSTOM_RowsNumber - 1 Then ending = CUSTOM_RowsNumber - 1
                     ' Any nonzero value reads as high.
                     bit = Convert.ToBoolean(Val(fileRES(2).Trim("'"c)))
 

@@ -201,6 +201,7 @@ Public Class frmENC_HALL
                                 ' the next line from running this check again.
                                 TestFlag = False
                                 cmb.SelectedIndex = HALL_Way(NumeroCamma)
+                                If cmb.SelectedIndex = 8 Then ArrayWayLabel(NumeroCamma).Font = New Font("Calibri", 9, FontStyle.Strikeout)
                                 Exit For
 
                             End If

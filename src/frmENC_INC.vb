@@ -162,7 +162,7 @@ Public Class frmENC_INC
     Private Sub PPR_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPPR.LostFocus
         If sender.Text = "" Then sender.Text = 1
         ' The limit is frmCAM.Encoder_MaxPPR until Mono is toggled. After that it is 4096 in mono
-        ' mode and 2048 in dual mode.
+        ' mode and 2048 in dual mode, and unchecking Mono checks the resolution again.
         If CDec(sender.Text) > MaxResolution Then
             sender.Text = MaxResolution
             ' Pads to five digits, e.g. 100 becomes "00100". MaxLength = 4 limits only typing, not
@@ -230,6 +230,7 @@ Public Class frmENC_INC
                             ' Goes back to the last accepted choice for this way. INC_Way below
                             ' then stores that old value again.
                             CMB.SelectedIndex = INC_Way(WayIndex)
+                            If CMB.SelectedIndex = 8 Then ArrayWayLabel(WayIndex).Font = New Font("Calibri", 9, FontStyle.Strikeout)
                             Exit For
                         End If
                     End If
@@ -282,6 +283,8 @@ Public Class frmENC_INC
             radZ_270.Enabled = False
         Else
             MaxResolution = 2048
+            ' The resolution is checked again against the lower limit.
+            PPR_LostFocus(txtPPR, New System.EventArgs)
             cmbWAY1.Enabled = True
             ' Moves B back to output 1. The duplicate check still applies if another way already
             ' uses 1.

@@ -46,7 +46,7 @@ Public Class GeneratorTests
         RunUI(Sub()
                   Dim f = MainWindow()
                   Dim d = Opened(Of HR820_SW.frmENC_INC)(f.btnENC_INC)
-                  Dim said = Answer("OK", "Yes", "Yes", "OK")
+                  Dim said = Answer("OK", "Yes", "Yes", "OK", "OK")
                   d.ckMono.Checked = True
                   Assert.Equal(8, d.cmbWAY1.SelectedIndex)
                   Enter(d, d.txtPPR, "9999")
@@ -64,6 +64,10 @@ Public Class GeneratorTests
                   d.btnOK.PerformClick()
                   Assert.Equal(HR820_SW.Messaggi.msg_WRONG_RESOLUTION(0), said(3))
                   Assert.False(d.btnOK.Enabled)
+                  ' Both directions again: the resolution is held to 2048 once more.
+                  d.ckMono.Checked = False
+                  Assert.Equal("Max PPR: 2048", said(4))
+                  Assert.Equal("02048", d.txtPPR.Text)
               End Sub)
     End Sub
 
@@ -123,6 +127,23 @@ Public Class GeneratorTests
                   d.btnOK.PerformClick()
                   ' Row 0 counts down from code 4, whose Gray code is 6.
                   Assert.Equal({False, True, True}, Enumerable.Range(0, 3).Select(Function(w) f.EPROM_BIN(0, w)).ToArray())
+
+                  ' So it does on a table of 1440 rows opened from a file.
+                  Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "cam-test-1440.xpl")
+                  File.WriteAllLines(path, {"CAM File", "", "#Resolution#", "1440", "", "#Ways Names#"}.Concat(Enumerable.Range(0, 8).Select(Function(w) "WAY" & w)).Concat({"", "#Ways Data#"}).Concat(Enumerable.Repeat("00000000", 1440)))
+                  Answer(path & ">Open", "Yes")
+                  f.ApriToolStripButton.PerformClick()
+                  d.btnOK.PerformClick()
+                  Assert.Equal({False, True, True}, Enumerable.Range(0, 3).Select(Function(w) f.EPROM_BIN(0, w)).ToArray())
+
+                  ' Ways swapped by hand go back to bit i on way i for a new resolution, unrefused.
+                  Dim refused = Answer("OK", "OK")
+                  bitWay(0).SelectedIndex = 8
+                  bitWay(1).SelectedIndex = 0
+                  bitWay(0).SelectedIndex = 1
+                  Enter(d, d.txtPPR, "5")
+                  Assert.Empty(refused)
+                  Assert.Equal({0, 1, 2}, Enumerable.Range(0, 3).Select(Function(b) bitWay(b).SelectedIndex).ToArray())
               End Sub)
     End Sub
 
@@ -199,7 +220,7 @@ Public Class GeneratorTests
 
     <Fact>
     Public Sub CustomSignalCsvExportAndImportGiveTheSameSignal()
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "hr820-test.csv")
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "cam-test.csv")
         File.Delete(path)
         RunUI(Sub()
                   Dim f = MainWindow()
@@ -220,7 +241,7 @@ Public Class GeneratorTests
 
     <Fact>
     Public Sub CustomSignalInQuarterDegrees()
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "hr820-test-angle.csv")
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "cam-test-angle.csv")
         File.Delete(path)
         RunUI(Sub()
                   Dim f = MainWindow()
@@ -228,6 +249,10 @@ Public Class GeneratorTests
                   Dim said = Answer("Yes", "Yes", "Yes", path & ">Save", path & ">Open", "OK", "Yes", "No", "Yes")
                   d.radModeAngle.PerformClick()
                   Assert.Equal("359.75", d.txtEnd.Text)
+                  ' A typed "." or "," is the decimal mark, once.
+                  d.txtStart.Text = ""
+                  Xdo("mousemove " & OnScreen(d.txtStart) & " click 1 type 10.,5")
+                  Assert.Equal("10.5", d.txtStart.Text)
                   ' Degrees: 10 to 20 sets the quarter positions 40 to 79.
                   SetRange(d, "10", "20", d.btnSet1)
                   Assert.True(f.EPROM_CUSTOM(40) And f.EPROM_CUSTOM(79) And Not f.EPROM_CUSTOM(39) And Not f.EPROM_CUSTOM(80))
@@ -236,6 +261,12 @@ Public Class GeneratorTests
                   d.btnOK.PerformClick()
                   Assert.True(f.EPROM_BIN(300, 2) And Not f.EPROM_BIN(200, 2) And Not f.EPROM_BIN(460, 2))
                   Assert.Equal("CANG2", f.panelCol.Controls(2).Text)
+                  ' INVERT on a CANG way sets a cell and clears it again.
+                  f.radCELLToggle.PerformClick()
+                  Cell(f, 0, 2).PerformClick()
+                  Assert.True(f.EPROM_BIN(0, 2))
+                  Cell(f, 0, 2).PerformClick()
+                  Assert.False(f.EPROM_BIN(0, 2))
 
                   ' With the CAM view in ANGLE mode too, it goes in as it is, named CUST.
                   f.radResolution2.PerformClick()
