@@ -15,6 +15,7 @@ Partial Public Class frmCAM
         On Error Resume Next
         'Aggiungiamo un font da file
         mFontFamily.AddFontFile("MyFont-Bold.ttf")
+        mFontFamily.Dispose()
 
         ' The form fills the full working-area height, starting at the top of the screen.
         Me.Height = My.Computer.Screen.WorkingArea.Height

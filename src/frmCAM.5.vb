@@ -249,7 +249,9 @@ Partial Public Class frmCAM
     Private Sub pbCAM_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbCAM.MouseLeave
         ' Wipe the marker strip and drop the mouse band, so the next paint returns to the centred
         ' band.
-        pbZoomEti.CreateGraphics().Clear(pbZoomEti.BackColor)
+        Using PBETIClear As Graphics = pbZoomEti.CreateGraphics()
+            PBETIClear.Clear(pbZoomEti.BackColor)
+        End Using
         CAMZoom_MouseMove = False
         pbCAM.Refresh()
         pbZoomEti.Refresh()
@@ -321,6 +323,7 @@ Partial Public Class frmCAM
         PBETIClear.DrawString(EtichettaSel, VizoneEtichetteFont, VizoneEtichetteBrush, New Rectangle(ImageXPos + 5, ImageYPos, ImageWidth, ImageHeight), VizoneEtichetteFormat)
         PBETIClear.Dispose()
         PBGRaphics.Dispose()
+        VizoneEtichetteFont.Dispose()
 
 
     End Sub
@@ -365,11 +368,17 @@ Partial Public Class frmCAM
 
             ' Only a way whose on-colour equals gOnAngleColor gets a filled label background.
             If WAY_ColorON(Eti) = gOnAngleColor Then
-                grafico.FillRectangle(New SolidBrush(WAY_ColorON(Eti)), New RectangleF(xEti - widthEti / 2, yEti - heightEti / 2, widthEti, heightEti))
+                Using LabelBrush As New SolidBrush(WAY_ColorON(Eti))
+                    grafico.FillRectangle(LabelBrush, New RectangleF(xEti - widthEti / 2, yEti - heightEti / 2, widthEti, heightEti))
+                End Using
             Else
-                grafico.FillRectangle(New SolidBrush(pbCAM_Etichette.BackColor), New RectangleF(xEti - widthEti / 2, yEti - heightEti / 2, widthEti, heightEti))
+                Using LabelBrush As New SolidBrush(pbCAM_Etichette.BackColor)
+                    grafico.FillRectangle(LabelBrush, New RectangleF(xEti - widthEti / 2, yEti - heightEti / 2, widthEti, heightEti))
+                End Using
             End If
-            grafico.DrawString(CStr(Eti), New Font("Arial", 8, FontStyle.Bold), Brushes.Black, New PointF(xEti, yEti), CenterFormat)
+            Using LabelFont As New Font("Arial", 8, FontStyle.Bold)
+                grafico.DrawString(CStr(Eti), LabelFont, Brushes.Black, New PointF(xEti, yEti), CenterFormat)
+            End Using
         Next
     End Sub
 #End Region

@@ -93,7 +93,9 @@ Partial Public Class frmCAM
             e.Graphics.DrawLine(Pens.Black, 0, Y, (pbZoomEti.Width \ 3) - 4, YEND)
 
 
-            e.Graphics.DrawString(CurrentValue, New Font("Arial", 8, FontStyle.Bold), Brushes.Black, (pbZoomEti.Width \ 3) - 4, Y - 6)
+            Using LabelFont As New Font("Arial", 8, FontStyle.Bold)
+                e.Graphics.DrawString(CurrentValue, LabelFont, Brushes.Black, (pbZoomEti.Width \ 3) - 4, Y - 6)
+            End Using
         Next
     End Sub
 #End Region

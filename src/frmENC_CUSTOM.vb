@@ -189,6 +189,8 @@ Public Class frmENC_CUSTOM
             frmCAM.EPROM_CUSTOM(i) = False
         Next
 
+        ' A view centre panned past the new last position is brought back onto the ring.
+        posToShowMid = posToShowMid Mod CUSTOM_RowsNumber
         ' tbZoom.Maximum may just have shrunk, so zoom and the visible count are recomputed from
         ' the current Value.
         tbZoom_Scroll(tbZoom, New EventArgs)
@@ -339,6 +341,7 @@ Public Class frmENC_CUSTOM
         Dim myPen As New Pen(Color.Green, 4)
         Dim ScalePen As New Pen(Color.Gray, 1)
         Dim ScaleDashedPen As New Pen(Color.DimGray, 1)
+        Dim ZeroPen As New Pen(Color.Red, 2)
         Dim dashValues As Single() = {1, 5, 1, 5}
 
         Dim xStart As Single
@@ -407,13 +410,17 @@ Public Class frmENC_CUSTOM
         If posToShowEnd >= CUSTOM_RowsNumber Then posToShowEnd -= CUSTOM_RowsNumber
 
         ' The yellow centre line marks posToShowMid.
-        myGraphics.DrawLine(New Pen(Color.Yellow, 2), Convert.ToSingle(pbWaveform.Width / 2), 0, Convert.ToSingle(pbWaveform.Width / 2), pbWaveform.Height)
+        Using CentrePen As New Pen(Color.Yellow, 2)
+            myGraphics.DrawLine(CentrePen, Convert.ToSingle(pbWaveform.Width / 2), 0, Convert.ToSingle(pbWaveform.Width / 2), pbWaveform.Height)
+        End Using
 
         ' 4/6 of the height equals UpperLevel (100 at height 151), so this dashed line lies under
         ' the low state.
         myGraphics.DrawLine(ScalePen, 0, (pbWaveform.Height \ 6) * 4, pbWaveform.Width, (pbWaveform.Height \ 6) * 4)   ' draw zero level
 
-        myGraphics.DrawString(ZoomValue & "%", New Font("Arial", 12, FontStyle.Bold), Brushes.White, pbWaveform.Width - 70, 5)     ' draw zoom value
+        Using ZoomFont As New Font("Arial", 12, FontStyle.Bold)
+            myGraphics.DrawString(ZoomValue & "%", ZoomFont, Brushes.White, pbWaveform.Width - 70, 5)     ' draw zoom value
+        End Using
 
         myGraphics.DrawImage(myManager.GetObject("CW"), New Rectangle(10, pbWaveform.Height - 21, 80, 20))
         For i = 0 To posToShowCount - 1
@@ -443,10 +450,10 @@ Public Class frmENC_CUSTOM
                 End If
 
                 If ModeAngleOn = True Then
-                    ' Position 0 gets a red line at the x where the window wraps past the last
-                    ' position, (CUSTOM_RowsNumber - posToShowStart) * posRapp.
+                    ' Position 0 gets a red line at its own x, where the window wraps past the
+                    ' last position.
                     If PosToShow <> 0 Then myGraphics.DrawLine(ScalePen, xStart, 0, xStart, (pbWaveform.Height \ 6) * 5) _
-                    Else myGraphics.DrawLine(New Pen(Color.Red, 2), Convert.ToSingle((CUSTOM_RowsNumber - posToShowStart) * posRapp), 0, Convert.ToSingle((CUSTOM_RowsNumber - posToShowStart) * posRapp), pbWaveform.Height)
+                    Else myGraphics.DrawLine(ZeroPen, xStart, 0, xStart, pbWaveform.Height)
 
                     For j = RowsPer_V_Grid To RowsPer_H_Grid - 1 Step RowsPer_V_Grid
                         myGraphics.DrawLine(ScaleDashedPen, Convert.ToSingle(xStart + j * posRapp), 0, Convert.ToSingle(xStart + j * posRapp), Convert.ToSingle(pbWaveform.Height / 6 * 4))
@@ -459,8 +466,8 @@ Public Class frmENC_CUSTOM
                         ' which can be several pixels wide when zoomed in.
                         myGraphics.DrawLine(ScalePen, xStart + posRapp, 0, xStart + posRapp, Convert.ToSingle((pbWaveform.Height \ 6) * 5))  ' draw double line
                     Else
-                        myGraphics.DrawLine(New Pen(Color.Red, 2), Convert.ToSingle((CUSTOM_RowsNumber - posToShowStart) * posRapp), 0, Convert.ToSingle((CUSTOM_RowsNumber - posToShowStart) * posRapp), pbWaveform.Height)
-                        myGraphics.DrawLine(New Pen(Color.Red, 2), Convert.ToSingle((CUSTOM_RowsNumber - posToShowStart) * posRapp + posRapp), 0, Convert.ToSingle((CUSTOM_RowsNumber - posToShowStart) * posRapp + posRapp), pbWaveform.Height)
+                        myGraphics.DrawLine(ZeroPen, xStart, 0, xStart, pbWaveform.Height)
+                        myGraphics.DrawLine(ZeroPen, Convert.ToSingle(xStart + posRapp), 0, Convert.ToSingle(xStart + posRapp), pbWaveform.Height)
                     End If
 
                     For j = RowsPer_V_Grid To RowsPer_H_Grid - 1 Step RowsPer_V_Grid
@@ -516,6 +523,8 @@ Public Class frmENC_CUSTOM
                     '' Text
                     myGraphics.DrawString(PosToShow, aFont, Brushes.White, New RectangleF(xStart + posRapp / 2 - aFontSize.Width / 2, verticalAxisLine, aFontSize.Width, aFontSize.Height), format)
                 End If
+                aFont.Dispose()
+                format.Dispose()
                 ' When a labelled position falls inside the first grid cell of the window, the
                 ' dashed lines before it are drawn as well. No earlier major line is in view to
                 ' draw them.
@@ -541,6 +550,10 @@ Public Class frmENC_CUSTOM
                 End If
             End If
         Next
+        myPen.Dispose()
+        ScalePen.Dispose()
+        ScaleDashedPen.Dispose()
+        ZeroPen.Dispose()
     End Sub
 
     ' Utilizzo della rotella mouse
@@ -643,6 +656,7 @@ Public Class frmENC_CUSTOM
                 frmCAM.EPROM_CUSTOM(i) = frmCAM.EPROM_BIN(i, cmbWayGet.SelectedIndex)
             Next
             pbWaveform.Refresh()
+            FormText_Update()
         End If
 
     End Sub
@@ -845,6 +859,7 @@ Public Class frmENC_CUSTOM
         Next
 
         pbWaveform.Refresh()
+        FormText_Update()
 
         MsgBox(Messaggi.msg_CSV_LOADED(CodiceLingua), MsgBoxStyle.Information, Messaggi.msg_CSV_LOADED_TITLE(CodiceLingua))
 
