@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Stand-in for the CAM encoder device, which can't be had here. It plays the device's side of
-''' the serial protocol that frmCAM.7.vb and frmCAM.8.vb speak, on its standard input and output:
+''' the serial protocol that frmCAM.GeneratorsAndLink.vb and frmCAM.ProgrammingFilesAndLanguage.vb
+''' speak, on its standard input and output:
 '''   socat PTY,link=/dev/ttyACM0,raw,echo=0 EXEC:"mono EncoderStandIn.exe"
 ''' makes it a serial port that the program finds. It holds an 8192-byte CAM memory and a
 ''' 32-bit password that the frames read and write.
