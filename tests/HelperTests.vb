@@ -1,16 +1,16 @@
-''' <summary>Module1's bit helpers, msg_GET and the embedded seven-segment font.</summary>
+''' <summary>BitwiseFunctions' bit helpers, msg_GET and the embedded seven-segment font.</summary>
 Public Class HelperTests
 
     <Fact>
     Public Sub BitHelpersGiveWhatTheirCommentsSay()
-        Assert.Equal(7, HR820_SW.Module1.BinToGray(5))
-        Assert.Equal(6, HR820_SW.Module1.GrayToBin(5, 3))
+        Assert.Equal(7, HR820_SW.BitwiseFunctions.BinToGray(5))
+        Assert.Equal(6, HR820_SW.BitwiseFunctions.GrayToBin(5, 3))
         ' Only the low NumBit bits are decoded.
-        Assert.Equal(5, HR820_SW.Module1.GrayToBin(7 Or 16, 3))
-        Assert.Equal(200, HR820_SW.Module1.GrayToBin(HR820_SW.Module1.BinToGray(200), 8))
-        Assert.Equal("0 0 0 0 0 1 0 1 ", HR820_SW.Module1.BinaryToString(5))
-        Assert.Equal("1 1 1 1 1 1 1 1 ", HR820_SW.Module1.BinaryToString(&H1FF))
-        Assert.Equal(HR820_SW.Messaggi.msg_ENC_NOT_CONNECTED(2), HR820_SW.Module1.msg_GET(2))
+        Assert.Equal(5, HR820_SW.BitwiseFunctions.GrayToBin(7 Or 16, 3))
+        Assert.Equal(200, HR820_SW.BitwiseFunctions.GrayToBin(HR820_SW.BitwiseFunctions.BinToGray(200), 8))
+        Assert.Equal("0 0 0 0 0 1 0 1 ", HR820_SW.BitwiseFunctions.BinaryToString(5))
+        Assert.Equal("1 1 1 1 1 1 1 1 ", HR820_SW.BitwiseFunctions.BinaryToString(&H1FF))
+        Assert.Equal(HR820_SW.Messaggi.msg_ENC_NOT_CONNECTED(2), HR820_SW.BitwiseFunctions.msg_GET(2))
     End Sub
 
     <Fact>

@@ -1,6 +1,6 @@
-Module Module1
+Module BitwiseFunctions
 
-    '****** Bitwise Funnctions
+    '****** Bitwise Functions
     Public Function BinToGray(ByVal Bin As Integer) As Integer
         Return ((Bin >> 1) Xor Bin)
     End Function
