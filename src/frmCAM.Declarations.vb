@@ -64,9 +64,8 @@ Partial Public Class frmCAM
 
 	''' <summary>
 	''' Entries pair by index with ArrayWayText, so both lists must keep 14 items in the same order.
-	''' The USB_ constants put 10, 13, 11, 12 and 14 here.
 	''' </summary>
-	Dim ArrayWayPin() = {3, 4, 7, 9, USB_KOM_OFF, USB_REQ_PASSWORD, 15, 16, 5, 6, 8, USB_KOM_ON, USB_CAM_SENDING, USB_TX_PASSWORD}
+	Dim ArrayWayPin() = {3, 4, 7, 9, 10, 13, 15, 16, 5, 6, 8, 11, 12, 14}
 	''' <summary>
 	''' One entry per column A to H. The six True entries match the six negated names "/A" to "/F".
 	''' </summary>
@@ -74,17 +73,17 @@ Partial Public Class frmCAM
 
 	Dim SelectionModeShift As Boolean = False
 	Dim SelectedWay As Integer = 0
-	Dim CELLClickMode As String = 0
+	Dim CELLClickMode As Integer = CELLClickModeNone
 
 
-	Public RowsNumber As Integer = 8192
+	Public RowsNumber As Integer = RowsNumber1
 	''' <summary>
-	''' First index covers RowsNumber rows (0 to 8192). Second is fixed at eight channels.
+	''' First index covers RowsNumber rows (0 to RowsNumber1). Second is fixed at eight channels.
 	''' </summary>
-	Public EPROM_BIN(0 To 8192, 0 To 7) As Boolean
-	Dim EPROM_BIN_WayCopy(0 To 8192) As Boolean
-	Public EPROM_CUSTOM(0 To 8192) As Boolean
-	Dim EPROM_GRAY(0 To 8192) As Byte
+	Public EPROM_BIN(0 To RowsNumber1, 0 To 7) As Boolean
+	Dim EPROM_BIN_WayCopy(0 To RowsNumber1) As Boolean
+	Public EPROM_CUSTOM(0 To RowsNumber1) As Boolean
+	Dim EPROM_GRAY(0 To RowsNumber1) As Byte
 
 	''' <summary>
 	''' Built from the colors at construction. Changing gOnColor or gOffColor afterwards does not
@@ -113,13 +112,13 @@ Partial Public Class frmCAM
 	Public Encoder_MaxBCD = 99
 
 	''' <summary>
-	''' 0 To 128 holds CMD_TX_ReqParameters1 (129) values.
+	''' 0 To 128 holds 129 values.
 	''' </summary>
-	Dim aPASS(0 To CMD_TX_ReqParameters1 - 1)
+	Dim aPASS(0 To 128)
 
 	Dim USB_RX(0 To 4)            'Used for working
 	Dim USB_TX(0 To 4)           'Used for working
-	Dim USB_RX_CAM(0 To CMD_TX_ReqParameters1 - 1)
+	Dim USB_RX_CAM(0 To 128)
 	Dim USB_ReceivedCommand = 0
 	Dim USB_ExpectedByte = 5
 

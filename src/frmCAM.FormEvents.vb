@@ -22,7 +22,7 @@ Partial Public Class frmCAM
         Me.Top = 0
 
         Me.Icon = myManager.GetObject("Welvemex_Icon_64")
-        USB_State = 0
+        USB_State = USB_NOT_CONNECTED
         ' Controls can now be set from non-UI threads, such as SerialPort events, without raising
         ' an exception.
         Control.CheckForIllegalCrossThreadCalls = False

@@ -152,7 +152,7 @@ Partial Public Class frmCAM
                         ' values.
                         Case 1      'Gray 11 bit (2048) - Mode Encoder #1
                             Encoder_MaxPPR = 2048
-                            xPulse_AbsResolution = 8192         '8192
+                            xPulse_AbsResolution = Encoder_AbsoluteResolution
                         Case 2      'Gray 16 bit (65536) - Mode Encoder #2
                             Encoder_MaxPPR = 65536
                             xPulse_AbsResolution = 262144         '262144
@@ -176,7 +176,7 @@ Partial Public Class frmCAM
                         Case 4
                             HR820_SWResolution = RowsNumber2
                         Case 5
-                            HR820_SWResolution = 8192           ' 8192
+                            HR820_SWResolution = RowsNumber1
                     End Select
                     If HR820_SWResolution > 0 Then
                         ' Shows degrees per row, so 1440 rows give 0.250°.
@@ -223,7 +223,7 @@ Partial Public Class frmCAM
                     Select Case USB_State
                         Case USB_KOM_OFF   'Chiusura della Comunicazione
                             USB_CAM_PROG_Procedure(1)   'Invio Trame di chiusura Comunicazione
-                        Case 9
+                        Case USB_EPROM_ERASE
                             USB_TX_CAM_StartAddr = 0                                'Reset Indirizzo Trasferimento
                             USB_CAM_PROG_Procedure(2)    'Invio Trame di scrittura CAM
                         Case USB_CAM_SENDING    'Procedura di scrittura CAM
@@ -269,7 +269,7 @@ Partial Public Class frmCAM
                     txtPWD.Text = Convert.ToString(PASSWORD)
                 Case CMD_RX_EPROMtoUSB
                     Select Case USB_State
-                        Case 8
+                        Case USB_REQ_CAM
                             ' The maximum is set only on the first block, so a read that does not
                             ' start at address 0 keeps the old maximum.
                             If USB_RX_CAM_StartAddr = 0 Then
@@ -453,8 +453,8 @@ L0:
         btnPWD_Write.Enabled = False
         led_Connection.Image = myManager.GetObject("Led_GREEN_ON")
         USB_TX_CAM_StartAddr = 0
-        ' State 8 selects the read branch when EPROM blocks arrive.
-        USB_State = 8
+        ' USB_REQ_CAM selects the read branch when EPROM blocks arrive.
+        USB_State = USB_REQ_CAM
         USB_REQ_CAMME(USB_TX_CAM_StartAddr)                                    'Invio Richiesta Lettura CAM    
 
     End Sub

@@ -129,7 +129,7 @@ Partial Public Class frmCAM
                 ' With 8192 rows the label is the raw row index. Otherwise each row is a quarter
                 ' degree: whole degrees show bold as "N°", and other rows show only the fraction
                 ' in a small font. For example, row 5 shows "0.25°".
-                If RowsNumber = 8192 Then
+                If RowsNumber = RowsNumber1 Then
                     .Text = i
                     .TextAlign = System.Drawing.ContentAlignment.MiddleCenter
 
@@ -229,7 +229,7 @@ Partial Public Class frmCAM
             With ArrayRowButton(i)
                 ' Same labelling as at initialization, but it uses the wrapped memory row R
                 ' instead of the visible index.
-                If RowsNumber = 8192 Then
+                If RowsNumber = RowsNumber1 Then
                     .Text = R
                 Else
                     If (R * 0.25 - Fix(R * 0.25)) = 0 Then
@@ -311,8 +311,8 @@ Partial Public Class frmCAM
                     ActualCol = Mid(.Name, 7, 1)
                     ' Mode 0 leaves the cell unchanged.
                     Select Case CELLClickMode
-                        Case 0 'NULLA
-                        Case 1 'ON
+                        Case CELLClickModeNone
+                        Case CELLClickModeSet
                             .BackColor = gOnColor
                             If gStartRowToShow + ActualRow < RowsNumber Then
                                 EPROM_BIN(gStartRowToShow + ActualRow, ActualCol) = True
@@ -320,7 +320,7 @@ Partial Public Class frmCAM
                                 EPROM_BIN((gStartRowToShow + ActualRow) - RowsNumber, ActualCol) = True
                             End If
                             FormText_Update()
-                        Case 2 'OFF
+                        Case CELLClickModeClear
                             .BackColor = gOffColor
                             If gStartRowToShow + ActualRow < RowsNumber Then
                                 EPROM_BIN(gStartRowToShow + ActualRow, ActualCol) = False
@@ -328,7 +328,7 @@ Partial Public Class frmCAM
                                 EPROM_BIN((gStartRowToShow + ActualRow) - RowsNumber, ActualCol) = False
                             End If
                             FormText_Update()
-                        Case 3 'INVERT
+                        Case CELLClickModeToggle
                             ' INVERT takes the current state from the button colour, not from
                             ' EPROM_BIN. A lit cell of a CANG way shows the angle colour.
                             If .BackColor = gOnColor Or .BackColor = gOnAngleColor Then

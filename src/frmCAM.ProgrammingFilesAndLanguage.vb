@@ -100,7 +100,7 @@ Partial Public Class frmCAM
     Private Sub fUSB_REQ_CONNECTION()
         Dim command(1) As Byte
         USB_ExpectedByte = 5
-        USB_State = 1
+        USB_State = USB_REQ_CONNECTION
         command(0) = CMD_TX_ReqConnection
         ' Any error from the port write is discarded, while USB_State and USB_ExpectedByte stay
         ' set as above.
@@ -149,7 +149,7 @@ Partial Public Class frmCAM
     Private Sub USB_CLEAR_EPROM()
         Dim command(5) As Byte
         USB_ExpectedByte = 5
-        USB_State = 9
+        USB_State = USB_EPROM_ERASE
         command(0) = CMD_TX_EPROMClear
         SP1.Write(command, 0, 5)
     End Sub

@@ -1,11 +1,6 @@
 Partial Public Class frmCAM
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' 1440 rows at a quarter degree each make one full turn.
-    ''' </summary>
-    Public Const RowsNumber2 As Integer = 1440
-
 #Region "PictureBox"
 
 #Region "WAY Current Selected"

@@ -1,8 +1,6 @@
 Partial Public Class frmCAM
     Inherits System.Windows.Forms.Form
 
-    Public Const USB_KOM_OFF As Integer = 10
-
 #Region "Enum"
 
 #End Region
@@ -16,7 +14,7 @@ Partial Public Class frmCAM
         If sender.name = btnZoomMinus.Name Then
             ' Zoom steps by doubling or halving and is clamped to ZoomValueMin..ZoomValueMax. With
             ' 8192 rows that gives 100, 200 ... 3200%.
-            If ZoomValue / 2 >= 100 Then
+            If ZoomValue / 2 >= ZoomValueMin Then
                 ZoomValue = ZoomValue / 2
                 btnZoomPlus.Enabled = True
                 btnZoomMinus.Enabled = True
@@ -215,7 +213,7 @@ Partial Public Class frmCAM
                 ' This compares against the current RowsNumber, so re-checking the old button
                 ' after a "No" does not prompt again. The button being unchecked has Checked False
                 ' and never prompts.
-                If sender.checked = True And RowsNumber <> 8192 Then
+                If sender.checked = True And RowsNumber <> RowsNumber1 Then
                     ChangeRes = True
                 End If
             Case radResolution2.Name
@@ -228,7 +226,7 @@ Partial Public Class frmCAM
             If MsgBox(Messaggi.msg_RESOLUTION_CHANGE(CodiceLingua), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Messaggi.msg_ATTENTION(CodiceLingua)) = MsgBoxResult.Yes Then
                 Select Case radButton.Name
                     Case radResolution1.Name
-                        RowsNumber = 8192
+                        RowsNumber = RowsNumber1
                         ZoomValueMax = 3200
                         ZoomValue = ZoomValueMin
                         ModeAngleOn = False
@@ -274,7 +272,7 @@ Partial Public Class frmCAM
                 btnZoom_Click(btnZoomMinus, New EventArgs)
             ElseIf RowsNumber = RowsNumber2 Then
                 Me.radResolution2.Checked = True
-            ElseIf RowsNumber = 8192 Then
+            ElseIf RowsNumber = RowsNumber1 Then
                 Me.radResolution1.Checked = True
 
             End If
@@ -294,14 +292,14 @@ Partial Public Class frmCAM
     Private Sub radCELLNone_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radCELLNone.CheckedChanged, radCELLSet.CheckedChanged, radCELLClear.CheckedChanged, radCELLToggle.CheckedChanged
         Select Case sender.name
             Case radCELLNone.Name
-                ' Maps None, Set, Clear and Toggle to the codes 0 to 3.
-                CELLClickMode = 0
+                ' Maps each radio button to its click mode.
+                CELLClickMode = CELLClickModeNone
             Case radCELLSet.Name
-                CELLClickMode = 1
+                CELLClickMode = CELLClickModeSet
             Case radCELLClear.Name
-                CELLClickMode = 2
+                CELLClickMode = CELLClickModeClear
             Case radCELLToggle.Name
-                CELLClickMode = 3
+                CELLClickMode = CELLClickModeToggle
         End Select
     End Sub
 #End Region

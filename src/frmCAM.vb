@@ -59,6 +59,10 @@ Partial Public Class frmCAM
     Const CELLClickModeToggle = 3
     '----------------------------------------------------------------
     Public Const RowsNumber1 = 8 * 1024
+    ''' <summary>
+    ''' 1440 rows at a quarter degree each make one full turn.
+    ''' </summary>
+    Public Const RowsNumber2 As Integer = 1440
     '----------------------------------------------------------------
     '----------------------------------------------------------------
     '----------------------------------------------------------------
@@ -98,6 +102,7 @@ Partial Public Class frmCAM
     Public Const USB_PROGRAMMING = 7
     Public Const USB_REQ_CAM = 8
     Public Const USB_EPROM_ERASE = 9
+    Public Const USB_KOM_OFF As Integer = 10
     Public Const USB_KOM_ON = 11
     Public Const USB_CAM_SENDING = 12
     Public Const USB_REQ_PASSWORD = 13

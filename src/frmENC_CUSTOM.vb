@@ -151,7 +151,7 @@ Public Class frmENC_CUSTOM
     ' Aggiornamento informazioni quando viene modificato lo stato del Mode
     Public Sub ModeUpdate()
         Select Case CUSTOM_RowsNumber
-            Case 1440
+            Case frmCAM.RowsNumber2
                 txtStart.Text = 0
                 ' The end field is shown in degrees: (1440 - 1) / 4 = 359.75.
                 txtEnd.Text = (CUSTOM_RowsNumber - 1) / 4
@@ -163,7 +163,7 @@ Public Class frmENC_CUSTOM
                 radModeAngle.Checked = True
                 btnOK.Enabled = True
 
-            Case 8192
+            Case frmCAM.RowsNumber1
                 txtStart.Text = 0
                 txtEnd.Text = CUSTOM_RowsNumber - 1
                 ModeAngleOn = False
@@ -174,7 +174,7 @@ Public Class frmENC_CUSTOM
                 radModeFull.Checked = True
                 ' Writing an 8192-step signal is allowed only when the main view also uses 8192
                 ' rows.
-                If frmCAM.RowsNumber = 8192 Then
+                If frmCAM.RowsNumber = frmCAM.RowsNumber1 Then
                     btnOK.Enabled = True
                 Else
                     btnOK.Enabled = False
@@ -802,7 +802,7 @@ Public Class frmENC_CUSTOM
 
         ' Sized for the largest resolution. Positions no row covers stay False, and only the first
         ' CUSTOM_RowsNumber entries are copied out.
-        Dim EPROM_CUSTOM_LOADED(8192) As Boolean
+        Dim EPROM_CUSTOM_LOADED(frmCAM.RowsNumber1) As Boolean
         Dim OpenFileName As String = OpenFileDialog1.FileName
         Dim curOUT As Integer
         Dim curIN As Integer
@@ -816,12 +816,11 @@ Public Class frmENC_CUSTOM
             ' Check line
             Select Case i
                 Case 2 ' check title line
-                    Dim fileField() = fileCSV(i).Split(","c)
-                    Dim fileRES = fileField.Select(Function(field) field).ToArray
+                    Dim fileRES() = fileCSV(i).Split(","c)
                     ' Exactly 8192 selects step units. Any other value is read as quarter degrees:
                     ' start times 4, end times 4 minus 1. The file's resolution only scales the
                     ' values and does not change CUSTOM_RowsNumber.
-                    If CInt(Val(fileRES(1).Trim("'"c))) = 8192 Then
+                    If CInt(Val(fileRES(1).Trim("'"c))) = frmCAM.RowsNumber1 Then
                         Factor = 1
                         Zero = 0
                     Else
@@ -831,8 +830,7 @@ Public Class frmENC_CUSTOM
 
                 Case Is > 5
 
-                    Dim fileField() = fileCSV(i).Split(","c)
-                    Dim fileRES = fileField.Select(Function(field) field).ToArray
+                    Dim fileRES() = fileCSV(i).Split(","c)
                     ' A blank or short row holds no run.
                     If fileRES.Length < 3 Then Continue For
 
@@ -874,9 +872,9 @@ Public Class frmENC_CUSTOM
                 Case radModeFull.Name
                     ' CheckedChanged fires for both radios on a switch. Only the newly checked one
                     ' whose resolution differs from the current one starts a change.
-                    If sender.checked = True And CUSTOM_RowsNumber <> 8192 Then ModeChanged = True
+                    If sender.checked = True And CUSTOM_RowsNumber <> frmCAM.RowsNumber1 Then ModeChanged = True
                 Case radModeAngle.Name
-                    If sender.checked = True And CUSTOM_RowsNumber <> 1440 Then ModeChanged = True
+                    If sender.checked = True And CUSTOM_RowsNumber <> frmCAM.RowsNumber2 Then ModeChanged = True
             End Select
         End If
 
@@ -884,9 +882,9 @@ Public Class frmENC_CUSTOM
             If (MsgBox(Messaggi.msg_CLEAR(CodiceLingua), (MsgBoxStyle.Question + MsgBoxStyle.YesNo), Messaggi.msg_CUSTOM_RESOLUTION(CodiceLingua))) = MsgBoxResult.Yes Then
                 Select Case (sender.name)
                     Case radModeFull.Name
-                        CUSTOM_RowsNumber = 8192
+                        CUSTOM_RowsNumber = frmCAM.RowsNumber1
                     Case radModeAngle.Name
-                        CUSTOM_RowsNumber = 1440
+                        CUSTOM_RowsNumber = frmCAM.RowsNumber2
                 End Select
                 ' ModeUpdate clears the signal, which is why the user is asked first.
                 ModeUpdate()
@@ -894,9 +892,9 @@ Public Class frmENC_CUSTOM
                 ' Restoring the old radio raises CheckedChanged again. Its resolution then
                 ' matches, so no second prompt appears.
                 Select Case CUSTOM_RowsNumber
-                    Case 1440
+                    Case frmCAM.RowsNumber2
                         radModeAngle.Checked = True
-                    Case 8192
+                    Case frmCAM.RowsNumber1
                         radModeFull.Checked = True
                 End Select
             End If

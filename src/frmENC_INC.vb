@@ -79,7 +79,7 @@ Public Class frmENC_INC
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         ''aggiunto codice gestione tasto invio per scrittura con ENTER
-        If keyData = 13 Then
+        If keyData = Keys.Enter Then
             If txtPPR.Focused Then
                 PPR_LostFocus(txtPPR, New EventArgs)
                 Return True
