@@ -246,7 +246,7 @@ Partial Public Class frmCAM
         End If
     End Sub
 
-    Private Sub ckTips_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckTips.CheckedChanged
+    Private Sub ckTips_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckTips.CheckedChanged
 
         ' Tooltips are shown only while the checkbox is ticked.
         ToolTip1.Active = ckTips.Checked

@@ -65,15 +65,15 @@ Partial Public Class frmCAM
     End Sub
     Public Shared Sub ENC_CUSTOM(ByVal WayD As Byte, ByVal Rename As Boolean, ByVal Resolution As Integer)
         Dim ScaleRatio As Double
-        Dim Temp As String
-        Temp = "CUST"
+        Dim NamePrefix As String
+        NamePrefix = "CUST"
         'Linee che cadono sulla traccia e linee che cadono fra due tracce
         If Resolution = frmCAM.RowsNumber Then
             For Posit = 0 To frmCAM.RowsNumber - 1
                 frmCAM.EPROM_BIN(Posit, WayD) = frmCAM.EPROM_CUSTOM(Posit)
             Next
         ElseIf Resolution = frmCAM.RowsNumber2 Then
-            Temp = "CANG"
+            NamePrefix = "CANG"
             ' Stretches the 1440-entry custom pattern onto the active rows. With 360 rows the
             ' ratio is 4, so row 10 reads entry 40.
             ScaleRatio = (frmCAM.RowsNumber2 / frmCAM.RowsNumber)
@@ -82,7 +82,7 @@ Partial Public Class frmCAM
             Next
         End If
         If Rename Then
-            frmCAM.ArrayColButton(WayD).Text = Temp & WayD
+            frmCAM.ArrayColButton(WayD).Text = NamePrefix & WayD
         End If
         frmCAM.TABLE_Update()
         frmCAM.FormText_Update()
@@ -135,7 +135,7 @@ Partial Public Class frmCAM
             Select Case USB_ReceivedCommand
                 Case CMD_RX_Connection
                     ' 135 xPulse_ENC_DualChannel HR820_SW HR820_SWResolution
-                    Dim Strings As String = ""
+                    Dim ResolutionText As String = ""
                     ' Flag byte: bit 0 dual channel, bit 1 HR820_SW, bits 2 and 3 the absolute
                     ' resolution code. For example, 6 gives 0, 1 and 1. The integer division binds
                     ' tighter than And.
@@ -180,9 +180,9 @@ Partial Public Class frmCAM
                     End Select
                     If HR820_SWResolution > 0 Then
                         ' Shows degrees per row, so 1440 rows give 0.250°.
-                        Strings = Format((360 / HR820_SWResolution), "0.000°")
+                        ResolutionText = Format((360 / HR820_SWResolution), "0.000°")
                     Else
-                        Strings = "nd"
+                        ResolutionText = "nd"
                     End If
                     '#####################################################################################
 
@@ -199,13 +199,13 @@ Partial Public Class frmCAM
                     If HR820_SW = 1 Then
                         Select Case CodiceLingua
                             Case = 0
-                                MsgBox("Firmware rev:  " & USB_RX(2) & vbLf & "CAM Ways: " & HR820_SW * 8 & " - (resolution: " & Strings & ")", MsgBoxStyle.Information, "DEVICE DETECTED")
+                                MsgBox("Firmware rev:  " & USB_RX(2) & vbLf & "CAM Ways: " & HR820_SW * 8 & " - (resolution: " & ResolutionText & ")", MsgBoxStyle.Information, "DEVICE DETECTED")
                             Case = 1
-                                MsgBox("Firmware rev:  " & USB_RX(2) & vbLf & "CAM Ways: " & HR820_SW * 8 & " - (risolutione: " & Strings & ")", MsgBoxStyle.Information, "DISPOITIVO RILEVATO")
+                                MsgBox("Firmware rev:  " & USB_RX(2) & vbLf & "CAM Ways: " & HR820_SW * 8 & " - (risolutione: " & ResolutionText & ")", MsgBoxStyle.Information, "DISPOITIVO RILEVATO")
                             Case = 2
-                                MsgBox("Firmware rez:  " & USB_RX(2) & vbLf & "CAM Ways: " & HR820_SW * 8 & " - (Auflösung: " & Strings & ")", MsgBoxStyle.Information, "ERKANNTES GERÄT")
+                                MsgBox("Firmware rez:  " & USB_RX(2) & vbLf & "CAM Ways: " & HR820_SW * 8 & " - (Auflösung: " & ResolutionText & ")", MsgBoxStyle.Information, "ERKANNTES GERÄT")
                             Case = 3
-                                MsgBox("Firmware rev:  " & USB_RX(2) & vbLf & "CAM Ways: " & HR820_SW * 8 & " - (resolución: " & Strings & ")", MsgBoxStyle.Information, "DISPOSITIVO DETECTADO")
+                                MsgBox("Firmware rev:  " & USB_RX(2) & vbLf & "CAM Ways: " & HR820_SW * 8 & " - (resolución: " & ResolutionText & ")", MsgBoxStyle.Information, "DISPOSITIVO DETECTADO")
                         End Select
                         btnRead.Enabled = True
                         btnWrite.Enabled = True

@@ -6,7 +6,7 @@ Partial Public Class frmCAM
 
 #Region "USB Programming"
 
-    Private Sub btnProgram_Click(sender As System.Object, e As System.EventArgs) Handles btnWrite.Click
+    Private Sub btnWrite_Click(sender As System.Object, e As System.EventArgs) Handles btnWrite.Click
         Dim StartAddress As Object
         Dim Address As Integer
         Dim EPROMAddress As Integer

@@ -160,7 +160,7 @@ Partial Public Class frmCAM
         pbEndRowToShow = (pbStartRowToShow + EtichettaRowsDiVisibiliNumber) - 1
 
         ' Pixel height of one row and pixel width of one way.
-        Dim LEDRDelCam As Object = (pbCAM.Height / EtichettaRowsDiVisibiliNumber)
+        Dim RowDelCam As Object = (pbCAM.Height / EtichettaRowsDiVisibiliNumber)
         Dim ColDelCam As Object = (pbCAM.Width) / (gColsNumber)
 
         ' The window can run off either end of the memory, so start and end wrap round; after
@@ -183,9 +183,9 @@ Partial Public Class frmCAM
         For CAMRowVal = 0 To (EtichettaRowsDiVisibiliNumber - 1)
             For CAMColVal = 0 To gColsNumber - 1
                 xCAM = CAMColVal * ColDelCam
-                yCAM = CAMRowVal * LEDRDelCam
+                yCAM = CAMRowVal * RowDelCam
                 xWidthCAM = ColDelCam
-                yHeightCAM = LEDRDelCam
+                yHeightCAM = RowDelCam
 
                 ' Wrap the row index past the end of the memory back to row 0.
                 If (pbStartRowToShow + CAMRowVal) < RowsNumber Then
@@ -254,7 +254,7 @@ Partial Public Class frmCAM
     Private Sub pbCAM_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbCAM.MouseMove
         Dim PBGRaphics As Graphics = pbCAM.CreateGraphics
 
-        Dim EtichettaRowsDiVisibiliNumber, LEDRDelCam As Object
+        Dim EtichettaRowsDiVisibiliNumber, RowDelCam As Object
         Dim CAMZoomRowsNumber As Single
         Dim CAMPartialMouseHeight As Integer
         ' Recount the visible rows from start and end, allowing for a wrapped window, e.g. start
@@ -264,21 +264,21 @@ Partial Public Class frmCAM
         Else
             EtichettaRowsDiVisibiliNumber = (pbEndRowToShow + (RowsNumber - pbStartRowToShow)) + 1
         End If
-        LEDRDelCam = pbCAM.Height / EtichettaRowsDiVisibiliNumber
-        CAMZoomRowsNumber = Convert.ToSingle(gRowsNumber * LEDRDelCam)
+        RowDelCam = pbCAM.Height / EtichettaRowsDiVisibiliNumber
+        CAMZoomRowsNumber = Convert.ToSingle(gRowsNumber * RowDelCam)
         CAMPartialMouseHeight = e.Y
         CAMZoom_MouseMove = True
         ' Band positions are in row units, a band gRowsNumber rows tall centred on the cursor;
         ' Paint highlights the rows between them.
-        CAMZoom_MouseStartPos = (CAMPartialMouseHeight - (CAMZoomRowsNumber / 2)) / LEDRDelCam
-        CAMZoom_MouseEndPos = CAMZoom_MouseStartPos + (CAMZoomRowsNumber / LEDRDelCam)
+        CAMZoom_MouseStartPos = (CAMPartialMouseHeight - (CAMZoomRowsNumber / 2)) / RowDelCam
+        CAMZoom_MouseEndPos = CAMZoom_MouseStartPos + (CAMZoomRowsNumber / RowDelCam)
         ' Refresh repaints at once, so Paint already sees the new band positions.
         pbCAM.Refresh()
 
-        If Fix((pbStartRowToShow + (e.Y / LEDRDelCam))) < RowsNumber Then
-            EtichettaSel = Fix((pbStartRowToShow + (e.Y / LEDRDelCam)))
+        If Fix((pbStartRowToShow + (e.Y / RowDelCam))) < RowsNumber Then
+            EtichettaSel = Fix((pbStartRowToShow + (e.Y / RowDelCam)))
         Else
-            EtichettaSel = Fix((pbStartRowToShow + (e.Y / LEDRDelCam))) - RowsNumber
+            EtichettaSel = Fix((pbStartRowToShow + (e.Y / RowDelCam))) - RowsNumber
         End If
 
         EtichettaMin = pbStartRowToShow
@@ -324,15 +324,15 @@ Partial Public Class frmCAM
     End Sub
     Private Sub pbCAM_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbCAM.MouseClick
 
-        Dim EtichettaRowsDiVisibiliNumber, LEDRDelCam, RowToSel As Object
+        Dim EtichettaRowsDiVisibiliNumber, RowDelCam, RowToSel As Object
         If pbStartRowToShow < pbEndRowToShow Then
             EtichettaRowsDiVisibiliNumber = pbEndRowToShow - pbStartRowToShow + 1
         Else
             EtichettaRowsDiVisibiliNumber = (pbEndRowToShow + (RowsNumber - pbStartRowToShow)) + 1
         End If
-        LEDRDelCam = pbCAM.Height / EtichettaRowsDiVisibiliNumber
+        RowDelCam = pbCAM.Height / EtichettaRowsDiVisibiliNumber
         ' Int floors the pixel position, so any point inside a row selects that row.
-        RowToSel = pbStartRowToShow + Int(e.Y / LEDRDelCam)
+        RowToSel = pbStartRowToShow + Int(e.Y / RowDelCam)
         If RowToSel >= RowsNumber Then
             RowToSel -= RowsNumber
         End If

@@ -161,13 +161,13 @@ Partial Public Class frmCAM
     Private ENC2_LeadingStr As String
     '---------------------------------------------
     '---------------------------------------------
-    Private ENC1_ReselutionH As Byte
-    Private ENC1_ReselutionL As Byte
+    Private ENC1_ResolutionH As Byte
+    Private ENC1_ResolutionL As Byte
     Private ENC1_Zero As Byte
     Private ENC1_Lead As Byte
     Private ENC1_Target As Byte
-    Private ENC2_ReselutionH As Byte
-    Private ENC2_ReselutionL As Byte
+    Private ENC2_ResolutionH As Byte
+    Private ENC2_ResolutionL As Byte
     Private ENC2_Zero As Byte
     Private ENC2_Lead As Byte
     Private ENC2_Target As Byte

@@ -23,7 +23,7 @@ Public Class frmENC_ABS
     ''' selections are not taken as user input. WAY_ComboBoxIndexChanged also clears it briefly to
     ''' block re-entry.
     ''' </summary>
-    Dim TestFlag = False
+    Dim HandleEvents = False
 
     ''' <summary>
     ''' Maps data bit i to a way index, where 8 means "X" and the bit is not written. Combos are
@@ -42,15 +42,15 @@ Public Class frmENC_ABS
         CodiceLingua = frmCAM.CodiceLingua
         ToolTip_Inizializza()
         '-- Font
-        Dim Font As New System.Drawing.Text.PrivateFontCollection()
+        Dim prvFont As New System.Drawing.Text.PrivateFontCollection()
         ' Stays in force for the rest of Load. A missing font file, a missing icon or any later
         ' error is skipped and the next line runs, so the designer font is kept when the font
         ' cannot be loaded.
         On Error Resume Next
-        Font.AddFontFile("Font\MyFont-Bold.ttf")
+        prvFont.AddFontFile("Font\MyFont-Bold.ttf")
         ' 86 is in points, the default unit. At 96 DPI that is about 115 px, the size the designer
         ' sets in pixels.
-        txtPPR.Font = New Font(Font.Families(0), 86, FontStyle.Regular)
+        txtPPR.Font = New Font(prvFont.Families(0), 86, FontStyle.Regular)
         Me.Icon = myManager.GetObject("Welvemex_Icon_64")
         BitAssignment_Update()
         Select Case CodiceLingua
@@ -68,7 +68,7 @@ Public Class frmENC_ABS
                 LanguageButtonText_ES()
         End Select
         ' From here on the handlers react to the user.
-        TestFlag = True
+        HandleEvents = True
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
@@ -158,7 +158,7 @@ Public Class frmENC_ABS
                     .Items.Add("X")
                     ' Keeps the first selection from running the duplicate check while the combos
                     ' are still being created.
-                    TestFlag = False
+                    HandleEvents = False
                     .SelectedItem = i
                     .TabIndex = 5 + i
 
@@ -179,10 +179,10 @@ Public Class frmENC_ABS
         Next
 
         ' Every call resets the mapping to bit i -> way i and marks unused bits X, so changing
-        ' resolution or code discards manual assignments. TestFlag is cleared meanwhile, so
+        ' resolution or code discards manual assignments. HandleEvents is cleared meanwhile, so
         ' WAY_ComboBoxIndexChanged does not check these assignments against the old ones.
-        Dim Flag = TestFlag
-        TestFlag = False
+        Dim Flag = HandleEvents
+        HandleEvents = False
         For i = 0 To frmCAM.gColsNumber - 1
             If i > NumBit - 1 Then
                 ArrayWayCombo(i).Enabled = False
@@ -199,13 +199,13 @@ Public Class frmENC_ABS
                 ArrayWayLabel(i).Font = New Font("Calibri", 9, FontStyle.Bold)
             End If
         Next
-        TestFlag = Flag
+        HandleEvents = Flag
 
 
     End Sub
 
     Private Sub btnLeading_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeading.Click
-        If TestFlag Then
+        If HandleEvents Then
             If ENC_Leading = "CW" Then
                 ENC_Leading = "CCW"
                 Select Case CodiceLingua
@@ -236,7 +236,7 @@ Public Class frmENC_ABS
         End If
     End Sub
     Private Sub Waveform_Update()
-        If TestFlag Then
+        If HandleEvents Then
             If ENC_Code = "BIN" Or ENC_Code = "BCD0" Or ENC_Code = "BCD1" Then
                 ' BCD previews share the binary images. The name is built as ABS_BIN_ or ABS_GRAY_
                 ' plus CW or CCW, so all four resources have to exist; GetObject returns Nothing
@@ -309,32 +309,32 @@ Public Class frmENC_ABS
         Dim ActualBox As ComboBox = sender
         ' The index is read from the 8th character of the name "cmbWayD" & i, so this works only
         ' while indices stay single-digit.
-        Dim Cosa = CInt(Mid(ActualBox.Name, 8, 1))
-        If TestFlag Then
+        Dim WayIndex = CInt(Mid(ActualBox.Name, 8, 1))
+        If HandleEvents Then
             ' "X" may be chosen on any number of combos; only way numbers have to be unique.
             If ActualBox.SelectedIndex = 8 Then
-                ArrayWayLabel(Cosa).Font = New Font("Calibri", 9, FontStyle.Strikeout)
+                ArrayWayLabel(WayIndex).Font = New Font("Calibri", 9, FontStyle.Strikeout)
             Else
-                ArrayWayLabel(Cosa).Font = New Font("Calibri", 9, FontStyle.Bold)
+                ArrayWayLabel(WayIndex).Font = New Font("Calibri", 9, FontStyle.Bold)
                 Dim Conto = ArrayWayCombo.Count        'elementi totali
                 ' Stops at Count - 2 to skip the last array slot, which never holds a combo.
                 For i = 0 To ArrayWayCombo.Count - 2
                     If ArrayWayCombo(i).Name <> ActualBox.Name Then
                         If ActualBox.SelectedIndex = ArrayWayCombo(i).SelectedIndex And ArrayWayCombo(i).SelectedIndex <> 8 Then
                             MsgBox(Messaggi.msg_WRONG_CHANNEL(CodiceLingua), vbQuestion + vbCritical + vbDefaultButton2, Messaggi.msg_ABS_ENC(CodiceLingua))
-                            ' Clearing TestFlag makes the nested SelectedIndexChanged raised by
+                            ' Clearing HandleEvents makes the nested SelectedIndexChanged raised by
                             ' the revert return at once. The lines after the loop then store the
                             ' restored way and set the flag back.
-                            TestFlag = False
-                            ActualBox.SelectedIndex = ABS_WAY(Cosa)
-                            If ActualBox.SelectedIndex = 8 Then ArrayWayLabel(Cosa).Font = New Font("Calibri", 9, FontStyle.Strikeout)
+                            HandleEvents = False
+                            ActualBox.SelectedIndex = ABS_WAY(WayIndex)
+                            If ActualBox.SelectedIndex = 8 Then ArrayWayLabel(WayIndex).Font = New Font("Calibri", 9, FontStyle.Strikeout)
                             Exit For
                         End If
                     End If
                 Next
             End If
-            ABS_WAY(Cosa) = ActualBox.SelectedIndex
-            TestFlag = True
+            ABS_WAY(WayIndex) = ActualBox.SelectedIndex
+            HandleEvents = True
         End If
     End Sub
 
@@ -361,7 +361,7 @@ Public Class frmENC_ABS
     End Sub
 
     Private Sub btnCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCode.Click
-        If TestFlag Then
+        If HandleEvents Then
             If ENC_Code = "BIN" Then
                 ENC_Code = "GRAY"
                 btnCode.Text = "GRAY"

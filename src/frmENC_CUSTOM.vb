@@ -3,7 +3,7 @@ Public Class frmENC_CUSTOM
     Dim ENC_Set = True
     Dim ENC_Start = 0
     Dim ENC_End = frmCAM.RowsNumber
-    Dim TestFlag = False
+    Dim HandleEvents = False
     Dim response As MsgBoxResult
     ' Zoom graph variable
 

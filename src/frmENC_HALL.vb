@@ -7,7 +7,7 @@ Public Class frmENC_HALL
 
     Dim ENC_Leading = "AB"
     Dim ENC_Index = 90
-    Dim TestFlag = False
+    Dim HandleEvents = False
     ''' <summary>
     ''' Declared with upper bound 3, so there are four slots. Only 0..2 are filled, and the loop in
     ''' cmbWAY_SelectedIndexChanged stops before slot 3.
@@ -26,7 +26,7 @@ Public Class frmENC_HALL
     Private myManager As System.Resources.ResourceManager
     Dim CodiceLingua
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmENC_HALL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Seleziono le risorse
         myManager = My.Resources.ResourceManager
         ' Values 0..3 select EN, IT, DE and ES. Any other value leaves the designer texts, and
@@ -71,14 +71,14 @@ Public Class frmENC_HALL
                 LanguageButtonText_ES()
         End Select
 
-        ' These raise SelectedIndexChanged, but TestFlag is still False, so no duplicate check
+        ' These raise SelectedIndexChanged, but HandleEvents is still False, so no duplicate check
         ' runs.
         cmbWAY0.SelectedIndex = 0
         cmbWAY1.SelectedIndex = 1
         cmbWAY2.SelectedIndex = 2
 
         ' Set last so that none of the handlers act on values assigned while the form loads.
-        TestFlag = True
+        HandleEvents = True
 
     End Sub
 
@@ -117,7 +117,7 @@ Public Class frmENC_HALL
     End Function
 
     Private Sub btnLeading_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLeading.Click
-        If TestFlag Then
+        If HandleEvents Then
             If ENC_Leading = "AB" Then
                 ENC_Leading = "BA"
                 btnLeading.Text = "H3 - H2 - H1"
@@ -130,7 +130,7 @@ Public Class frmENC_HALL
     End Sub
 
     Private Sub Waveform_Update()
-        If TestFlag Then
+        If HandleEvents Then
             ' The resource name is built from ENC_Leading, so both HALL_AB and HALL_BA images must
             ' exist.
             pbWaveform.Image = myManager.GetObject("HALL_" & ENC_Leading)
@@ -184,7 +184,7 @@ Public Class frmENC_HALL
         ' naming so the index matches ArrayWayLabel and HALL_Way.
         NumeroCamma = CInt(Mid(cmb.Name, 7, 1))
 
-        If TestFlag Then
+        If HandleEvents Then
             ' Index 8 is "X", meaning the channel is not written. Several channels may be X at
             ' once.
             If cmb.SelectedIndex = 8 Then
@@ -199,7 +199,7 @@ Public Class frmENC_HALL
                                 MsgBox(msg_WRONG_CHANNEL(CodiceLingua), MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, msg_HALL_ENC(CodiceLingua))
                                 ' Stops the nested SelectedIndexChanged raised by the revert on
                                 ' the next line from running this check again.
-                                TestFlag = False
+                                HandleEvents = False
                                 cmb.SelectedIndex = HALL_Way(NumeroCamma)
                                 If cmb.SelectedIndex = 8 Then ArrayWayLabel(NumeroCamma).Font = New Font("Calibri", 9, FontStyle.Strikeout)
                                 Exit For
@@ -212,7 +212,7 @@ Public Class frmENC_HALL
             ' Stores either the new choice or the reverted one, so HALL_Way always holds the last
             ' accepted value.
             HALL_Way(NumeroCamma) = cmb.SelectedIndex
-            TestFlag = True
+            HandleEvents = True
         End If
     End Sub
 

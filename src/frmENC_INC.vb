@@ -3,7 +3,7 @@ Public Class frmENC_INC
 #Region "VARIABLE"
     Dim ENC_Leading = "AB"        'Direzione segnali
     Dim ENC_Index = 90            'Larghezza segnale Zero
-    Dim TestFlag = False
+    Dim HandleEvents = False
     Dim response As MsgBoxResult                            'Risposta alla sovrascrittura
 
     ''' <summary>
@@ -24,7 +24,7 @@ Public Class frmENC_INC
     Dim CodiceLingua
 #End Region
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmENC_INC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         myManager = My.Resources.ResourceManager
 
@@ -73,7 +73,7 @@ Public Class frmENC_INC
         cmbWAY2.SelectedIndex = 2
         ' Set only after the initial selections above, so they skip the duplicate check and the
         ' waveform update during load.
-        TestFlag = True
+        HandleEvents = True
     End Sub
 
 
@@ -115,7 +115,7 @@ Public Class frmENC_INC
     Private Sub btnLeading_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLeading.Click
         ''chiamata alta funzione di update del waveform
 
-        If TestFlag Then
+        If HandleEvents Then
             ' Any value other than "AB" toggles back to "AB".
             Select Case ENC_Leading
                 Case "AB"
@@ -129,7 +129,7 @@ Public Class frmENC_INC
         End If
     End Sub
     Private Sub Waveform_Update()
-        If TestFlag Then
+        If HandleEvents Then
             ' Builds the resource name from leading and index, e.g. "MONO_BA_180". A combination
             ' with no matching resource makes GetObject return Nothing, which clears the preview.
             pbWaveform.Image = myManager.GetObject("MONO_" & ENC_Leading & "_" & ENC_Index)
@@ -141,7 +141,7 @@ Public Class frmENC_INC
 
     'SELECT Z_INDEX
     Private Sub radZ_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radZ_90.CheckedChanged, radZ_180.CheckedChanged, radZ_270.CheckedChanged, radZ_360.CheckedChanged
-        If TestFlag Then
+        If HandleEvents Then
             ' Takes the text after "radZ_", so "radZ_90" gives "90". The suffix becomes part of
             ' the waveform resource name, so renaming these radio buttons changes which image is
             ' loaded.
@@ -205,7 +205,7 @@ Public Class frmENC_INC
         ' the index into ArrayWayLabel and INC_Way, so the combo names must keep this pattern.
         Dim WayIndex As Integer = CMB.Name.Substring(6, 1)
 
-        If TestFlag Then
+        If HandleEvents Then
 
             ' Index 8 is the "X" item, the ninth entry after "0" to "7". It means this signal is
             ' not written.
@@ -222,10 +222,10 @@ Public Class frmENC_INC
                         ' allowed.
                         If CMB.SelectedIndex = CB.SelectedIndex And CB.SelectedIndex <> 8 Then
                             MsgBox(msg_WRONG_CHANNEL(CodiceLingua), MsgBoxStyle.Exclamation + MsgBoxStyle.DefaultButton2, msg_INC_ENC(CodiceLingua))
-                            ' Clearing TestFlag makes the SelectedIndexChanged raised by the
+                            ' Clearing HandleEvents makes the SelectedIndexChanged raised by the
                             ' revert below do nothing, so the check does not run again on the
                             ' restored value.
-                            TestFlag = False
+                            HandleEvents = False
 
                             ' Goes back to the last accepted choice for this way. INC_Way below
                             ' then stores that old value again.
@@ -238,7 +238,7 @@ Public Class frmENC_INC
             End If
             'Salvo le Camme impostate
             INC_Way(WayIndex) = CMB.SelectedIndex
-            TestFlag = True
+            HandleEvents = True
         End If
     End Sub
 
