@@ -108,7 +108,7 @@ Partial Public Class frmCAM
         If txtPWD.Focused Then Return MyBase.ProcessCmdKey(msg, keyData)
         Select Case keyData
             Case Keys.Left
-                For Each MyCnt As Control In CType(panelCAM.Controls, IEnumerable)
+                For Each MyCnt As Control In panelCAM.Controls
                     If MyCnt.Focused And TypeOf MyCnt Is Button Then
                         ' The cell's position is read from its button name: the row is characters
                         ' 5-6 and the column is character 7. So the column must be a single digit,
@@ -127,7 +127,7 @@ Partial Public Class frmCAM
                 Next
 
             Case Keys.Right
-                For Each MyCnt As Control In CType(panelCAM.Controls, IEnumerable)
+                For Each MyCnt As Control In panelCAM.Controls
                     If MyCnt.Focused And TypeOf MyCnt Is Button Then
                         Dim IndexRow As Double = Val(Mid(MyCnt.Name, 5, 2))
                         Dim IndexCol As Double = Val(Mid(MyCnt.Name, 7, 1))
@@ -141,7 +141,7 @@ Partial Public Class frmCAM
                     End If
                 Next
             Case Keys.Up
-                For Each MyCnt As Control In CType(panelCAM.Controls, IEnumerable)
+                For Each MyCnt As Control In panelCAM.Controls
                     If MyCnt.Focused And TypeOf MyCnt Is Button Then
                         Dim IndexRow As Double = Val(Mid(MyCnt.Name, 5, 2))
                         Dim IndexCol As Double = Val(Mid(MyCnt.Name, 7, 1))
@@ -157,7 +157,7 @@ Partial Public Class frmCAM
                 Next
 
             Case Keys.Down
-                For Each MyCnt As Control In CType(panelCAM.Controls, IEnumerable)
+                For Each MyCnt As Control In panelCAM.Controls
                     If MyCnt.Focused And TypeOf MyCnt Is Button Then
                         Dim IndexRow As Double = Val(Mid(MyCnt.Name, 5, 2))
                         Dim IndexCol As Double = Val(Mid(MyCnt.Name, 7, 1))
@@ -171,7 +171,7 @@ Partial Public Class frmCAM
                 Next
 
             Case Keys.Delete, Keys.D0, Keys.NumPad0
-                For Each MyCnt As Control In CType(panelCAM.Controls, IEnumerable)
+                For Each MyCnt As Control In panelCAM.Controls
                     If MyCnt.Focused And TypeOf MyCnt Is Button Then
                         Dim IndexRow As Double = Val(Mid(MyCnt.Name, 5, 2))
                         Dim IndexCol As Double = Val(Mid(MyCnt.Name, 7, 1))
@@ -189,7 +189,7 @@ Partial Public Class frmCAM
                     End If
                 Next
             Case Keys.D1, Keys.NumPad1
-                For Each MyCnt As Control In CType(panelCAM.Controls, IEnumerable)
+                For Each MyCnt As Control In panelCAM.Controls
                     If MyCnt.Focused And TypeOf MyCnt Is Button Then
                         Dim IndexRow As Double = Val(Mid(MyCnt.Name, 5, 2))
                         Dim IndexCol As Double = Val(Mid(MyCnt.Name, 7, 1))
@@ -203,7 +203,7 @@ Partial Public Class frmCAM
                     End If
                 Next
             Case Keys.OemPipe
-                For Each MyCnt As Control In CType(panelCAM.Controls, IEnumerable)
+                For Each MyCnt As Control In panelCAM.Controls
                     If MyCnt.Focused And TypeOf MyCnt Is Button Then
                         Dim IndexRow As Double = Val(Mid(MyCnt.Name, 5, 2))
                         Dim IndexCol As Double = Val(Mid(MyCnt.Name, 7, 1))

@@ -1,15 +1,6 @@
 Partial Public Class frmCAM
     Inherits System.Windows.Forms.Form
 
-    ' ##############################################################################
-    ' #                               Global Variables                             #
-    ' ##############################################################################
-
-
-#Region "Serial Port Constants, Variables and Arrays"
-
-#End Region
-
     Public Shared Sub ENC_ABS(ByVal WayD() As Byte, ByVal Resolution As Integer, ByVal Leading As String, ByVal Code As String, ByVal Rename As Boolean)
         Dim PPR As Double
         Dim tempBYTE(8) As Boolean
@@ -375,7 +366,6 @@ Partial Public Class frmCAM
 
             Exit Sub
         End If
-L0:
         Timer1.Enabled = False
         led_Connection.Image = myManager.GetObject("Led_GREEN_OFF")
         btnRead.Enabled = False

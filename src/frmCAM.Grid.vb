@@ -64,7 +64,7 @@ Partial Public Class frmCAM
             For j = 0 To gColsNumber - 1 'ciclo sulle colonne
 
                 ' Buttons are created only once; later calls only recolour them from EPROM_BIN.
-                If ArrayCellButton(i, j) Is Nothing = True Then
+                If ArrayCellButton(i, j) Is Nothing Then
                     ArrayCellButton(i, j) = New Button
 
                     panelCAM.Controls.Add(ArrayCellButton(i, j))
@@ -102,7 +102,7 @@ Partial Public Class frmCAM
 
 
         For i = 0 To gRowsNumber - 1 'ciclo sulle righe
-            If ArrayRowButton(i) Is Nothing = True Then
+            If ArrayRowButton(i) Is Nothing Then
                 ArrayRowButton(i) = New Button
 
                 panelRow.Controls.Add(ArrayRowButton(i))
@@ -147,7 +147,7 @@ Partial Public Class frmCAM
         Next
 
         For i = 0 To gColsNumber - 1 'ciclo sulle righe SUL PANEL COL
-            If ArrayColButton(i) Is Nothing = True Then
+            If ArrayColButton(i) Is Nothing Then
                 ArrayColButton(i) = New Button
 
                 panelCol.Controls.Add(ArrayColButton(i))
@@ -392,6 +392,5 @@ Partial Public Class frmCAM
     End Sub
 
     Private Sub HandleDynamicRowButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim CellClicked As Button = sender
     End Sub
 End Class

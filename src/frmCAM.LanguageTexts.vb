@@ -1,10 +1,9 @@
 Imports System.IO
 Imports System.IO.Ports
-#Region "  FORM CAMS COMUNS FUNCTIONS  "
 Partial Public Class frmCAM
     Inherits System.Windows.Forms.Form
 
-#Region "Tooltip language"
+#Region "Language"
     ''' <summary>
     ''' Sets the German captions only. Tooltips come from ToolTip_Inizializza, which picks its texts
     ''' from CodiceLingua, not from which caption routine ran. After a language change, run both or
@@ -299,4 +298,3 @@ Partial Public Class frmCAM
 #End Region
 
 End Class
-#End Region

@@ -181,7 +181,7 @@ Partial Public Class frmCAM
         ' The address goes high byte first, so 0x1234 is sent as 0x12 then 0x34. Assigning the
         ' result to a Byte only works for addresses below 65536.
         command(1) = Address >> 8
-        command(2) = Address And CByte(&HFF)
+        command(2) = Address And &HFF
         For i = 0 To 15
             command(3 + i) = EPROM_GRAY(Address + i)
         Next

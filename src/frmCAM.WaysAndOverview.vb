@@ -252,8 +252,6 @@ Partial Public Class frmCAM
         pbZoomEti.Refresh()
     End Sub
     Private Sub pbCAM_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbCAM.MouseMove
-        Dim PBGRaphics As Graphics = pbCAM.CreateGraphics
-
         Dim EtichettaRowsDiVisibiliNumber, RowDelCam As Object
         Dim CAMZoomRowsNumber As Single
         Dim CAMPartialMouseHeight As Integer
@@ -265,7 +263,7 @@ Partial Public Class frmCAM
             EtichettaRowsDiVisibiliNumber = (pbEndRowToShow + (RowsNumber - pbStartRowToShow)) + 1
         End If
         RowDelCam = pbCAM.Height / EtichettaRowsDiVisibiliNumber
-        CAMZoomRowsNumber = Convert.ToSingle(gRowsNumber * RowDelCam)
+        CAMZoomRowsNumber = gRowsNumber * RowDelCam
         CAMPartialMouseHeight = e.Y
         CAMZoom_MouseMove = True
         ' Band positions are in row units, a band gRowsNumber rows tall centred on the cursor;
@@ -317,7 +315,6 @@ Partial Public Class frmCAM
         PBETIClear.DrawImage(myManager.GetObject("Eti_Sel"), ImageXPos, ImageYPos, ImageWidth, ImageHeight)
         PBETIClear.DrawString(EtichettaSel, VizoneEtichetteFont, VizoneEtichetteBrush, New Rectangle(ImageXPos + 5, ImageYPos, ImageWidth, ImageHeight), VizoneEtichetteFormat)
         PBETIClear.Dispose()
-        PBGRaphics.Dispose()
         VizoneEtichetteFont.Dispose()
 
 

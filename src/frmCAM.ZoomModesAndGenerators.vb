@@ -1,10 +1,6 @@
 Partial Public Class frmCAM
     Inherits System.Windows.Forms.Form
 
-#Region "Enum"
-
-#End Region
-
 #Region "PictureBox:  pbZoomEti | pbZoomDimensione | pbZoomToView"
     'Gestione barra di Zoom
 

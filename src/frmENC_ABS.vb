@@ -316,7 +316,6 @@ Public Class frmENC_ABS
                 ArrayWayLabel(WayIndex).Font = New Font("Calibri", 9, FontStyle.Strikeout)
             Else
                 ArrayWayLabel(WayIndex).Font = New Font("Calibri", 9, FontStyle.Bold)
-                Dim Conto = ArrayWayCombo.Count        'elementi totali
                 ' Stops at Count - 2 to skip the last array slot, which never holds a combo.
                 For i = 0 To ArrayWayCombo.Count - 2
                     If ArrayWayCombo(i).Name <> ActualBox.Name Then

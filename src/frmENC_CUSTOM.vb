@@ -284,13 +284,13 @@ Public Class frmENC_CUSTOM
     ' Edit
     Private Sub txtStartEnd_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtStart.KeyUp, txtEnd.KeyUp
         If sender.Text <> "" Then
-            Dim temp = Convert.ToDouble(sender.Text)
+            Dim typedValue = Convert.ToDouble(sender.Text)
             If ModeAngleOn = True Then
                 ' Values past the last position are clamped. Example: angle mode caps at (1440 -
                 ' 1) * 0.25 = 359.75.
-                If (temp * 4) >= CUSTOM_RowsNumber Then sender.Text = (CUSTOM_RowsNumber - 1) * 0.25
+                If (typedValue * 4) >= CUSTOM_RowsNumber Then sender.Text = (CUSTOM_RowsNumber - 1) * 0.25
             Else
-                If temp >= CUSTOM_RowsNumber Then sender.Text = CUSTOM_RowsNumber - 1
+                If typedValue >= CUSTOM_RowsNumber Then sender.Text = CUSTOM_RowsNumber - 1
             End If
         Else
             ' An emptied box falls back to 0.
@@ -614,29 +614,29 @@ Public Class frmENC_CUSTOM
     Private Sub btnSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSet0.Click, btnSet1.Click
 
         Dim i As Integer
-        Dim Temp1, Temp2 As Integer
+        Dim FirstPos, LastPos As Integer
         If sender.name = btnSet0.Name Then ENC_Set = False Else ENC_Set = True
         If ModeAngleOn = True Then
             ' Degrees become quarter-degree positions, with the end exclusive. Example: 10 to 20
             ' sets positions 40..79. In full mode both ends are inclusive.
-            Temp1 = Convert.ToDouble(txtStart.Text) * 4
-            Temp2 = (Convert.ToDouble(txtEnd.Text) * 4 - 1)
+            FirstPos = Convert.ToDouble(txtStart.Text) * 4
+            LastPos = (Convert.ToDouble(txtEnd.Text) * 4 - 1)
         Else
-            Temp1 = Val(txtStart.Text)
-            Temp2 = Val(txtEnd.Text)
+            FirstPos = Val(txtStart.Text)
+            LastPos = Val(txtEnd.Text)
         End If
 
         ' An end below the start selects a range that wraps through position 0. Example: 8000 to
         ' 100 sets 8000..8191 and 0..100.
-        If Temp2 < Temp1 Then
-            For i = Temp1 To (CUSTOM_RowsNumber - 1)
+        If LastPos < FirstPos Then
+            For i = FirstPos To (CUSTOM_RowsNumber - 1)
                 frmCAM.EPROM_CUSTOM(i) = ENC_Set
             Next
-            For i = 0 To Temp2
+            For i = 0 To LastPos
                 frmCAM.EPROM_CUSTOM(i) = ENC_Set
             Next
         Else
-            For i = Temp1 To Temp2
+            For i = FirstPos To LastPos
                 frmCAM.EPROM_CUSTOM(i) = ENC_Set
             Next
         End If
